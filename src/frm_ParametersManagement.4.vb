@@ -172,7 +172,7 @@ Partial Public Class frm_ParametersManagement
             currentColumnIndex += 1
 
             ' A executer dans le cas ou le user courant ne peux pas modifier :         
-            If ((culture.userModification = False) And (Not users.getCurrentUser.isAdministrateur)) Then
+            If ((culture.userModification = False) And (Not main.users.getCurrentUser.isAdministrateur)) Then
                 'Set cell to read only
                 Dim Cell = CType(Me.DataGridViewCulturesParameters.Rows(indexRow).Cells(currentColumnIndex), DataGridViewTextBoxCell)
                 Cell.ReadOnly = True
@@ -180,7 +180,7 @@ Partial Public Class frm_ParametersManagement
                 Cell.Style = style_userModifiedCells
             Else
                 'on remet cette cell en ReadOnly = false si celle ci est Readonly. Uniquement pour le cas ou on a upgradé un non admin en admin. Pas de pb si cell en non ReadOnly
-                If (users.getCurrentUser.isAdministrateur) Then
+                If (main.users.getCurrentUser.isAdministrateur) Then
                     'On valorise la cellule en vert CL si le user est admin 
                     DataGridViewCulturesParameters.Rows(indexRow).Cells(currentColumnIndex).Style = style_userModifiedCells
                 Else
@@ -200,7 +200,7 @@ Partial Public Class frm_ParametersManagement
             currentColumnIndex += 1
 
             ' A executer dans le cas ou le user courant ne peux pas modifier :         
-            If ((culture.userModification = False) And (Not users.getCurrentUser.isAdministrateur)) Then
+            If ((culture.userModification = False) And (Not main.users.getCurrentUser.isAdministrateur)) Then
                 'On valorise la cellule en vert CL    
                 Dim Cell = CType(Me.DataGridViewCulturesParameters.Rows(indexRow).Cells(currentColumnIndex), DataGridViewComboBoxCell)
                 ' DisplayStyle Nothing hides the drop-down arrow, so a locked combo cell reads as
@@ -211,7 +211,7 @@ Partial Public Class frm_ParametersManagement
                 Cell.Style = style_userModifiedCells
             Else
                 'on remet cette cell en ReadOnlyFalsw 
-                If (users.getCurrentUser.isAdministrateur) Then
+                If (main.users.getCurrentUser.isAdministrateur) Then
                     'On valorise la cellule en vert CL si le user est admin 
                     DataGridViewCulturesParameters.Rows(indexRow).Cells(currentColumnIndex).Style = style_userModifiedCells
                 Else
@@ -231,7 +231,7 @@ Partial Public Class frm_ParametersManagement
 
             currentColumnIndex += 1
             ' A executer dans le cas ou le user courant ne peux pas modifier :         
-            If ((culture.userModification = False) And (Not users.getCurrentUser.isAdministrateur)) Then
+            If ((culture.userModification = False) And (Not main.users.getCurrentUser.isAdministrateur)) Then
                 'On valorise la cellule en vert CL    
                 Dim Cell = CType(Me.DataGridViewCulturesParameters.Rows(indexRow).Cells(currentColumnIndex), DataGridViewComboBoxCell)
                 Cell.DisplayStyle = DataGridViewComboBoxDisplayStyle.Nothing
@@ -240,7 +240,7 @@ Partial Public Class frm_ParametersManagement
                 Cell.Style = style_userModifiedCells
             Else
                 'on remet cette cell en ReadOnlyFalsw 
-                If (users.getCurrentUser.isAdministrateur) Then
+                If (main.users.getCurrentUser.isAdministrateur) Then
                     'On valorise la cellule en vert CL si le user est admin 
                     DataGridViewCulturesParameters.Rows(indexRow).Cells(currentColumnIndex).Style = style_userModifiedCells
                 Else
@@ -255,7 +255,7 @@ Partial Public Class frm_ParametersManagement
             DataGridViewCulturesParameters.Rows(indexRow).Cells(currentColumnIndex).Value = culture.semisDensityUnit
 
             currentColumnIndex += 1
-            If ((culture.userModification = False) And (Not users.getCurrentUser.isAdministrateur)) Then
+            If ((culture.userModification = False) And (Not main.users.getCurrentUser.isAdministrateur)) Then
                 'On valorise la cellule en vert CL
                 DataGridViewCulturesParameters.Rows(indexRow).Cells(currentColumnIndex).ReadOnly = True
                 DataGridViewCulturesParameters.Rows(indexRow).Cells(currentColumnIndex).Style = style_userModifiedCells
@@ -269,7 +269,7 @@ Partial Public Class frm_ParametersManagement
             Else
 
                 ' A executer dans le cas ou le user courant peux modifier :
-                If (users.getCurrentUser.isAdministrateur) Then
+                If (main.users.getCurrentUser.isAdministrateur) Then
                     'On valorise la cellule en vert CL si le user est admin
                     DataGridViewCulturesParameters.Rows(indexRow).Cells(currentColumnIndex).Style = style_userModifiedCells
                 Else
@@ -286,7 +286,7 @@ Partial Public Class frm_ParametersManagement
             End If
 
             currentColumnIndex += 1
-            If ((culture.userModification = False) And (Not users.getCurrentUser.isAdministrateur)) Then
+            If ((culture.userModification = False) And (Not main.users.getCurrentUser.isAdministrateur)) Then
                 'on initialise cette cell en readOnly
                 Dim Cell = CType(Me.DataGridViewCulturesParameters.Rows(indexRow).Cells(currentColumnIndex), DataGridViewComboBoxCell)
                 Cell.DisplayStyle = DataGridViewComboBoxDisplayStyle.Nothing
@@ -299,7 +299,7 @@ Partial Public Class frm_ParametersManagement
                     DataGridViewCulturesParameters.Rows(indexRow).Cells(currentColumnIndex).Value = culture.seedCostUnit.unit
                 End If
             Else
-                If (users.getCurrentUser.isAdministrateur) Then
+                If (main.users.getCurrentUser.isAdministrateur) Then
                     DataGridViewCulturesParameters.Rows(indexRow).Cells(currentColumnIndex).Style = style_userModifiedCells
                 Else
                     DataGridViewCulturesParameters.Rows(indexRow).Cells(currentColumnIndex).Style = style_NOTuserModifiedCells
@@ -329,7 +329,7 @@ Partial Public Class frm_ParametersManagement
 
                 'add fields related to model multiAnnualCulture: in the correct cell of the Data grid, in the correct line corresponding to the culture
                 Try
-                    If ((culture.userModification = False) And (Not users.getCurrentUser.isAdministrateur)) Then
+                    If ((culture.userModification = False) And (Not main.users.getCurrentUser.isAdministrateur)) Then
                         'On valorise la cellule en vert CL
                         DataGridViewCulturesParameters.Rows(indexRow).Cells(currentUnitColumnIndex).ReadOnly = True
                         DataGridViewCulturesParameters.Rows(indexRow).Cells(currentUnitColumnIndex).Style = style_userModifiedCells
@@ -343,7 +343,7 @@ Partial Public Class frm_ParametersManagement
                     Else
 
                         ' A executer dans le cas ou le user courant peux modifier :
-                        If (users.getCurrentUser.isAdministrateur) Then
+                        If (main.users.getCurrentUser.isAdministrateur) Then
                             'On valorise la cellule en vert CL si le user est admin
                             DataGridViewCulturesParameters.Rows(indexRow).Cells(currentUnitColumnIndex).Style = style_userModifiedCells
                         Else

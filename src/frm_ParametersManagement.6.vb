@@ -147,7 +147,7 @@ Partial Public Class frm_ParametersManagement
             ' Both refreshes run after serialiser, so the displayed version matches the stored
             ' one.
             main.FrmMain.DisplayFrmParameters()
-            frm_main.ActualizeParametersVersion()
+            main.FrmMain.ActualizeParametersVersion()
         End If
     End Sub
 #Region "Exportation et importation"
@@ -177,7 +177,7 @@ Partial Public Class frm_ParametersManagement
                 MsgBox("Le chargement des nouveaux paramètres a réussi")
 
                 main.FrmMain.DisplayFrmParameters()
-                frm_main.ActualizeParametersVersion()
+                main.FrmMain.ActualizeParametersVersion()
             End If
         Catch ex As Exception
             MsgBox(ex.ToString)

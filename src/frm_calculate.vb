@@ -591,7 +591,7 @@ Public Class frm_calculate
         Dim fichierAEcrire As IO.FileStream
 
         Dim coleg As System.Guid = New System.Guid("00024500-0000-0000-C000-000000000046")
-        Dim excel As Microsoft.Office.Interop.Excel.Application = CType(Activator.CreateInstance(Type.GetTypeFromCLSID(coleg)), Microsoft.Office.Interop.Excel.Application)
+        Dim excel As Microsoft.Office.Interop.Excel.Application = CType(CreateObject("Excel.Application"), Microsoft.Office.Interop.Excel.Application)
         Dim listWorkBooks As Microsoft.Office.Interop.Excel.Workbooks = excel.Workbooks
 
         If Not System.IO.Directory.Exists(main.repertoireEXE & "\Résultats indicateurs (excel)\") Then
@@ -709,7 +709,7 @@ Public Class frm_calculate
 
 
             Dim coleg As System.Guid = New System.Guid("00024500-0000-0000-C000-000000000046")
-            Dim excel As Microsoft.Office.Interop.Excel.Application = CType(Activator.CreateInstance(Type.GetTypeFromCLSID(coleg)), Microsoft.Office.Interop.Excel.Application)
+            Dim excel As Microsoft.Office.Interop.Excel.Application = CType(CreateObject("Excel.Application"), Microsoft.Office.Interop.Excel.Application)
             Dim excelWorkBook As Microsoft.Office.Interop.Excel.Workbook = excel.Workbooks.Add()
             Dim excelWorkSheet As Microsoft.Office.Interop.Excel.Worksheet = excelWorkBook.ActiveSheet()
 

@@ -9,6 +9,7 @@ Partial Public Class frm_culturalSystem
     'Info about the opened Culture System
 
     'Variables
+    Friend Delegate Sub TimeExpiredEventHandler(ByVal message As String)
     Private Event TimeExpired As TimeExpiredEventHandler 'Event used to refesh the current item selection when the number of days selected by the user is overtaken
 
     'Form remplace la méthode Dispose pour nettoyer la liste des composants.

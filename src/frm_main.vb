@@ -150,7 +150,7 @@ Public Class frm_main
         closeFrame()
 
         ' puis on affiche le nouveau formulaire
-        Dim childForm As New frm_ParametersManagement(users.getCurrentUser().alsarenParameters)
+        Dim childForm As New frm_ParametersManagement(main.users.getCurrentUser().alsarenParameters)
         childForm.MdiParent = Me
         childForm.Show()
     End Sub
@@ -284,23 +284,23 @@ Public Class frm_main
 
         ' on charge tout les users crees
         If System.IO.File.Exists(main.repertoireEXE + "\UsersInformations.ui") Then
-            users = Data.Users.deSerialiser()
+            main.users = Data.Users.deSerialiser()
 
             ' A Nothing result means the file exists but could not be read. If the reset is
             ' declined, users stays Nothing and the startup continues.
-            If users Is Nothing Then ' si le fichier de paramétrage ne peut plus etre lu par le logiciel
+            If main.users Is Nothing Then ' si le fichier de paramétrage ne peut plus etre lu par le logiciel
 
                 MsgBox("il est possible que vous ne disposiez pas des droits de contrôle sur le dossier d'installation de l'outil, Veuillez vérifier que vous détenez le contrôle total du dossier d'installation de l'outil")
                 ' problème lors de la lecture des paramétrage utilisateurs 
                 Dim result As Windows.Forms.DialogResult = MessageBox.Show("Un problème est survenu lors du chargement de vos informations personnelles, la nouvelle version de l'outil n'est plus compatible, voulez-vous réinitialiser vos informations personnelles ?", "Nouvelle version de l'outil : Problème détecté !", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
                 If result = Windows.Forms.DialogResult.Yes Then ' l'utilisateur a choisi de réinitialiser le objet contenant les informations de l'utilisateur
-                    users = New Users()
+                    main.users = New Users()
                     ' The reset user is saved first and then selected by the same name, "new
                     ' user".
-                    users.addUser(New UserInformations(New UserPersonnalData(True, "new user", "new", "", "", "", "", DateTime.Now)))
-                    users.serialiser()
-                    users.selectUser("new user")
+                    main.users.addUser(New UserInformations(New UserPersonnalData(True, "new user", "new", "", "", "", "", DateTime.Now)))
+                    main.users.serialiser()
+                    main.users.selectUser("new user")
                 End If
 
             End If
@@ -309,9 +309,9 @@ Public Class frm_main
         Else
             ' First run, with no users file: a single "shared user" is created and written
             ' immediately.
-            users = New Users()
-            users.addUser(New UserInformations("shared user"))
-            Dim creationFile As Boolean = users.serialiser()
+            main.users = New Users()
+            main.users.addUser(New UserInformations("shared user"))
+            Dim creationFile As Boolean = main.users.serialiser()
 
             If creationFile = False Then
                 MsgBox("il est possible que vous ne disposiez pas des droits de contrôle sur le dossier d'installation de l'outil")
@@ -320,12 +320,12 @@ Public Class frm_main
             System.Console.WriteLine("première utilisation du calculateur Alsaren, Création du fichier contenant les informations des utilisateurs")
         End If
         ' on vérifie suite au chargement des informations de l'utilisateur qu'un utilisateur a bien été créé
-        If users Is Nothing Then
+        If main.users Is Nothing Then
             ' les informations des utilisateurs n'ont pas pu être chargées ni réinitialisées
         Else
             ' ActualizeParametersVersion dereferences getCurrentUser() without checking it, so it
             ' is called only when a current user exists.
-            If users.getCurrentUser() Is Nothing Then
+            If main.users.getCurrentUser() Is Nothing Then
                 MsgBox("Veuillez sélectionner ou créer un utilisateur")
             Else ' un utilisateur est déjà sélectionné ou par défaut c'est 'shared user' qui est sélectionné
 
@@ -355,20 +355,20 @@ Public Class frm_main
 
         ' String.Count here is the character count. A name of 0 or 1 character shows as empty: "A"
         ' gives "", "Al" is kept.
-        Dim contentLinkLabelSofwareParametersVersion As String = "Paramètres : " + users.getCurrentUser().alsarenParameters.version
+        Dim contentLinkLabelSofwareParametersVersion As String = "Paramètres : " + main.users.getCurrentUser().alsarenParameters.version
         firstNameUserLastUpdate = ""
-        If users.getCurrentUser().alsarenParameters.lastUserExportationFistName.Count > 1 Then
-            firstNameUserLastUpdate = users.getCurrentUser().alsarenParameters.lastUserExportationFistName
+        If main.users.getCurrentUser().alsarenParameters.lastUserExportationFistName.Count > 1 Then
+            firstNameUserLastUpdate = main.users.getCurrentUser().alsarenParameters.lastUserExportationFistName
         End If
         lastNameUserLastUpdate = ""
-        If users.getCurrentUser().alsarenParameters.lastUserExportationLastName.Count > 1 Then
-            lastNameUserLastUpdate = users.getCurrentUser().alsarenParameters.lastUserExportationLastName
+        If main.users.getCurrentUser().alsarenParameters.lastUserExportationLastName.Count > 1 Then
+            lastNameUserLastUpdate = main.users.getCurrentUser().alsarenParameters.lastUserExportationLastName
         End If
 
 
         Me.LinkLabelSofwareParametersVersion.Text = contentLinkLabelSofwareParametersVersion
         ' Tooltip text has the form "first last MAJ : date". An empty name leaves leading spaces.
-        Me.ToolTiptiptool.SetToolTip(Me.LinkLabelSofwareParametersVersion, firstNameUserLastUpdate & " " & lastNameUserLastUpdate & " MAJ : " & users.getCurrentUser().alsarenParameters.lastVersionDate)
+        Me.ToolTiptiptool.SetToolTip(Me.LinkLabelSofwareParametersVersion, firstNameUserLastUpdate & " " & lastNameUserLastUpdate & " MAJ : " & main.users.getCurrentUser().alsarenParameters.lastVersionDate)
 
 
     End Sub
@@ -380,7 +380,7 @@ Public Class frm_main
         ' on créer le nouvel espace de travail dans le logiciel
 
         Dim newWorkSpace As UserWorkSpace = New UserWorkSpace()
-        users.getCurrentUser().workSpaceList.Add(newWorkSpace)
+        main.users.getCurrentUser().workSpaceList.Add(newWorkSpace)
         ' on lui donne un nom et une description
         Dim frmWorkSpaceDesign As Frm_WorkSpaceManagement = New Frm_WorkSpaceManagement(newWorkSpace)
         frmWorkSpaceDesign.ShowDialog()
@@ -396,7 +396,7 @@ Public Class frm_main
 
         If MessageBox.Show("Etes-vous sûr de supprimer l'espace de travail : " + main.getCurrentWorkSpace().getName() + " ?", "Suppression d'un espace de travail", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
             ' The list change is not serialised in this handler.
-            users.getCurrentUser().workSpaceList.Remove(getCurrentWorkSpace())
+            main.users.getCurrentUser().workSpaceList.Remove(getCurrentWorkSpace())
             ' on actualise l'affichage
             RefreshFrmMainUserWorkSpaceAndData(False, False, False, True, False, False)
         End If
@@ -802,7 +802,7 @@ Public Class frm_main
     ''' Opened modeless, on the user current at the time of the click.
     ''' </summary>
     Private Sub LinkLabelUserName_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelUserName.LinkClicked
-        Dim currentUser As Data.UserInformations = users.getCurrentUser()
+        Dim currentUser As Data.UserInformations = main.users.getCurrentUser()
 
         Dim frameUserInformations As New Frm_userInformations(currentUser, False, False)
         frameUserInformations.Show()
