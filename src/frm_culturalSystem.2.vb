@@ -446,7 +446,7 @@ Partial Public Class frm_culturalSystem
                     For Each page As TabPage In pagesToCreates
                         ' Every page is modelled on the template's first page, and its controls
                         ' are copied onto it in top-to-bottom order.
-                        setControlName(controlBox.TabPages(0), page, itkNumber, itk, True, pagesToCreates.IndexOf(page))
+                        setControlName((controlBox.TabPages(0)), page, itkNumber, itk, True, pagesToCreates.IndexOf(page))
                         ' Page 0 is the main crop or main harvest; further pages show their index,
                         ' for example "1" and "2".
                         If pagesToCreates.IndexOf(page) = 0 Then

@@ -536,6 +536,40 @@ Partial Public Class frm_culturalSystem
         currentCultureSystem.priceContextImputs.value = ComboBoxPriceContextImputs.Text
     End Sub
 
+    Private Sub ComboBoxPriceContextHarvestSell_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBoxPriceContextHarvestSell.SelectedIndexChanged
+        ' Stores the combobox text as the harvest sale price context.
+        currentCultureSystem.priceContextHarvestSell.value = ComboBoxPriceContextHarvestSell.Text
+    End Sub
+
+    ''' <summary>
+    ''' The form then goes on with its own copy, so later edits stay unsaved until the next save.
+    ''' </summary>
+    Private Sub ButtonSaveCulturalSystem_Click(sender As System.Object, e As System.EventArgs) Handles ButtonSaveCulturalSystem.Click
+        If FrmMain.SaveCulturalSystem(Me) Then
+            currentCultureSystem = Utilities.CloneObject.clone(currentCultureSystem)
+            userModificationSinceSave = False
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Exports the system as it stands on screen, unsaved edits included.
+    ''' </summary>
+    Private Sub ButtonExportCulturalSystem_Click(sender As System.Object, e As System.EventArgs) Handles ButtonExportCulturalSystem.Click
+        FrmMain.ExportCulturalSystem(currentCultureSystem)
+    End Sub
+
+    Private Sub ButtonDisplayFrmImage_Click(sender As System.Object, e As System.EventArgs) Handles ButtonDisplayFrmImage.Click
+        Dim calcul As New Data.AlsarenCalcul()
+        calcul.culturesSystemsList.Add(currentCultureSystem)
+        Dim frmImage As New frm_report(calcul.getCulturalSystemsDrawing(), currentCultureSystem.name)
+        frmImage.Show()
+    End Sub
+
+    Private Sub frm_culturalSystem_Scroll(sender As Object, e As ScrollEventArgs) Handles Me.Scroll
+        ' The year columns are drawn again where the scroll has moved them.
+        Me.Invalidate(True)
+    End Sub
+
     Private Sub LabelCulturalSystemName_TextChanged(sender As Object, e As EventArgs) Handles LabelCulturalSystemName.TextChanged
         ' DisplayCurrentCulturalSystem sets this label from the name. That raises this event,
         ' which writes the same value back.

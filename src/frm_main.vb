@@ -25,32 +25,7 @@ Public Class frm_main
                 Dim currentFrmCulturalSystem As frm_culturalSystem = DirectCast(childrenFrame, frm_culturalSystem)
                 If currentFrmCulturalSystem.userModificationSinceSave = True Then ' des modifications ont été effectuées
                     If MessageBox.Show("Souhaitez-vous enregistrer le travail effectué sur le système de culture en cours : " + currentFrmCulturalSystem.currentCultureSystem.name + " ?", "Enregistrement du système de culture", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                        If main.FrmMain.ListBoxUserWorkspace.SelectedItems.Count = 0 Then ' l'utilisateur n'a pas sélectionné d'espace de travail
-                            MsgBox("Veuillez sélectionner un espace de travail dans l'interface principale afin d'enregistrer le système de culture")
-                            saveSucces = False
-                        Else
-                            ' Within a workspace, cultural systems are identified by name. The
-                            ' name lookup decides between adding a new system and replacing an
-                            ' existing one.
-                            If main.getCurrentWorkSpace().getWorkSpaceCulturalSystem(currentFrmCulturalSystem.currentCultureSystem.name) Is Nothing Then ' le système de culture n'existe pas dans l'espace de travail
-
-                                main.getCurrentWorkSpace().addCultureSystem(currentFrmCulturalSystem.currentCultureSystem)
-                            Else ' remplacement du système de culture dans l'espace de travail
-                                If MessageBox.Show("Etes-vous sûr de vouloir écraser les informations du système de culture : " + currentFrmCulturalSystem.currentCultureSystem.name + " ?", "Enregsitrement du système de culture", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                                    ' The old entry is removed before the new one is added, so the
-                                    ' workspace holds one system per name.
-                                    main.getCurrentWorkSpace().culturesSystems.Remove(main.getCurrentWorkSpace().getWorkSpaceCulturalSystem(currentFrmCulturalSystem.currentCultureSystem.name))
-                                    main.getCurrentWorkSpace().addCultureSystem(currentFrmCulturalSystem.currentCultureSystem)
-                                Else
-                                    saveSucces = False
-                                End If
-
-                            End If
-                            ' This runs whether or not the overwrite was accepted, once a
-                            ' workspace is selected.
-                            main.users.serialiser() ' l'objet contenant toutes les données des utilisateurs utilisé pour le calculateur Alsaren est sérialisé, ce qui actualise les données de l'utilisateur
-                            main.RefreshFrmMainUserWorkSpaceAndData(False, False, True, False, False, False)
-                        End If
+                        saveSucces = SaveCulturalSystem(currentFrmCulturalSystem)
                     End If
                 End If
 
@@ -104,6 +79,42 @@ Public Class frm_main
         End If
 
         Return returnValue
+    End Function
+
+    ''' <summary>
+    ''' Saves the form's cultural system into the workspace selected in the main window; a system of
+    ''' the same name is replaced once the user confirms. Returns False when no workspace is selected
+    ''' or the overwrite is declined.
+    ''' </summary>
+    Public Function SaveCulturalSystem(ByVal currentFrmCulturalSystem As frm_culturalSystem) As Boolean
+        Dim saveSucces As Boolean = True
+        If main.FrmMain.ListBoxUserWorkspace.SelectedItems.Count = 0 Then ' l'utilisateur n'a pas sélectionné d'espace de travail
+            MsgBox("Veuillez sélectionner un espace de travail dans l'interface principale afin d'enregistrer le système de culture")
+            saveSucces = False
+        Else
+            ' Within a workspace, cultural systems are identified by name. The
+            ' name lookup decides between adding a new system and replacing an
+            ' existing one.
+            If main.getCurrentWorkSpace().getWorkSpaceCulturalSystem(currentFrmCulturalSystem.currentCultureSystem.name) Is Nothing Then ' le système de culture n'existe pas dans l'espace de travail
+
+                main.getCurrentWorkSpace().addCultureSystem(currentFrmCulturalSystem.currentCultureSystem)
+            Else ' remplacement du système de culture dans l'espace de travail
+                If MessageBox.Show("Etes-vous sûr de vouloir écraser les informations du système de culture : " + currentFrmCulturalSystem.currentCultureSystem.name + " ?", "Enregsitrement du système de culture", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+                    ' The old entry is removed before the new one is added, so the
+                    ' workspace holds one system per name.
+                    main.getCurrentWorkSpace().culturesSystems.Remove(main.getCurrentWorkSpace().getWorkSpaceCulturalSystem(currentFrmCulturalSystem.currentCultureSystem.name))
+                    main.getCurrentWorkSpace().addCultureSystem(currentFrmCulturalSystem.currentCultureSystem)
+                Else
+                    saveSucces = False
+                End If
+
+            End If
+            ' This runs whether or not the overwrite was accepted, once a
+            ' workspace is selected.
+            main.users.serialiser() ' l'objet contenant toutes les données des utilisateurs utilisé pour le calculateur Alsaren est sérialisé, ce qui actualise les données de l'utilisateur
+            main.RefreshFrmMainUserWorkSpaceAndData(False, False, True, False, False, False)
+        End If
+        Return saveSucces
     End Function
 
     Private Sub ButtonUserChoicDescription_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonUserChoicDescription.Click
@@ -425,9 +436,16 @@ Public Class frm_main
     ''' Uses SelectedItem. The timer enables export only when exactly one system is selected.
     ''' </summary>
     Private Sub ButtonSaveCulturalSystem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonExportCulturalSystem.Click
-        Dim saveDialog As New SaveFileDialog()
         ' on récupère le système de culture sélectionné
-        Dim currentCultureSystem As Data.CultureSystem = main.getCurrentWorkSpace().getWorkSpaceCulturalSystem(Me.ListBoxWorkSpaceCulturalSystem.SelectedItem.ToString())
+        ExportCulturalSystem(main.getCurrentWorkSpace().getWorkSpaceCulturalSystem(Me.ListBoxWorkSpaceCulturalSystem.SelectedItem.ToString()))
+    End Sub
+
+    ''' <summary>
+    ''' Writes the cultural system to a .sdc file that the user names, in the "systèmes de culture"
+    ''' folder.
+    ''' </summary>
+    Public Sub ExportCulturalSystem(ByVal currentCultureSystem As Data.CultureSystem)
+        Dim saveDialog As New SaveFileDialog()
 
         ' exportation de fichier : sauvegarde dans le dossier systèmes de culture
         ' creation du dossier si il n'existe pas

@@ -11,6 +11,9 @@ Module Program
     ''' and shows its main window: frm_main's load runs as it does after the splash.
     ''' </summary>
     Function StartProgram(Optional ByVal firstRun As Boolean = True) As frm_main
+        ' The program's folder is the tests' folder, where the build put what ships beside the exe
+        ' (under the test host, Application.StartupPath is the host's own folder).
+        GetType(main).GetField("repertoireEXE").SetValue(Nothing, AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c))
         If main.FrmMain IsNot Nothing Then main.FrmMain.Dispose()
         If firstRun Then File.Delete(UsersFile)
         main.FrmMain = New frm_main
@@ -32,7 +35,8 @@ Module Program
         Try
             Return method.Invoke(target, args)
         Catch ex As Reflection.TargetInvocationException
-            Throw ex.InnerException
+            Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
+            Throw
         End Try
     End Function
 

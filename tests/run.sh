@@ -8,7 +8,7 @@ xvfb=$!
 trap 'kill $xvfb 2>/dev/null' EXIT
 for i in $(seq 50); do [ -s /tmp/calculateur-xvfb.num ] && break; sleep 0.1; done
 export DISPLAY=":$(head -1 /tmp/calculateur-xvfb.num)" MONO_IOMAP=all
-dotnet test tests/CalculateurAlsaren.Tests.vbproj -c Release 2>&1 | tee /tmp/calculateur-tests.log
+dotnet test tests/CalculateurAlsaren.Tests.vbproj -c Release "$@" 2>&1 | tee /tmp/calculateur-tests.log
 status=$?
 summary=$(grep -E "(Passed|Failed)! +- Failed: +[0-9]+, Passed: +[0-9]+" /tmp/calculateur-tests.log | tail -1)
 [ -n "$summary" ] || exit 1
