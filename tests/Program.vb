@@ -41,3 +41,92 @@ Module Program
     End Function
 
 End Module
+
+''' <summary>
+''' What a user enters on the screens before a job, entered the way those screens store it.
+''' </summary>
+Module Scenario
+
+    ReadOnly Property Categories As List(Of String)
+        Get
+            Return CalculateurAlsaren.My.MyProject.Forms.frm_culturalSystem.getAllCategories()
+        End Get
+    End Property
+
+    ReadOnly Property Parameters As AlsarenParameters
+        Get
+            Return main.users.getCurrentUser.alsarenParameters
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' A crop of the user's own, with its sale prices, and the fertilizers' energy costs filled.
+    ''' </summary>
+    Function AddCrop(ByVal name As String, Optional ByVal middlePrice As Double = 180) As CultureParameters
+        Dim crop As New CultureParameters()
+        crop.setParametersValues(name, 0.5, 1.5, 2, 7, 6, 15, 30, 20, 25, 10, middlePrice - 30, middlePrice, middlePrice + 30)
+        crop.userModification = True
+        Parameters.culturesParameters.Add(crop)
+        For Each fertilizer As FertilizerParameters In Parameters.fertilizerParameters
+            fertilizer.setParametersValues(fertilizer.name, 0.05, 1, 1.2, 1.4)
+        Next
+        Return crop
+    End Function
+
+    ''' <summary>
+    ''' Opens a new system as the main window does once its name is given.
+    ''' </summary>
+    Function OpenNewSystem(ByVal name As String) As frm_culturalSystem
+        main.FrmMain.ListBoxUserWorkspace.SelectedIndex = 0
+        Dim system As New CultureSystem With {.name = name}
+        system.itkList.Add(New Itk())
+        main.FrmMain.DisplayFrmCulturalSystem(system, Categories)
+        Return OpenSystemForm()
+    End Function
+
+    Function OpenSystemForm() As frm_culturalSystem
+        Return main.FrmMain.MdiChildren.OfType(Of frm_culturalSystem).Single()
+    End Function
+
+    Sub Click(ByVal form As frm_culturalSystem, ByVal buttonName As String, Optional ByVal year As Integer = 0)
+        Run(form, "ClicButtonYearItk", form.getControl(buttonName, year), EventArgs.Empty)
+    End Sub
+
+    Sub Choose(ByVal form As frm_culturalSystem, ByVal comboName As String, ByVal item As String, Optional ByVal year As Integer = 0)
+        CType(form.getControl(comboName, year), ComboBox).SelectedItem = item
+    End Sub
+
+    Sub Type(ByVal form As frm_culturalSystem, ByVal numberName As String, ByVal value As Decimal, Optional ByVal year As Integer = 0)
+        Dim box As NumericUpDown = form.getControl(numberName, year)
+        box.Value = value
+        Run(form, "ItksValueChange", box, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>
+    ''' Year 1 sown and harvested with the crop, at the given yield; prices "Moyen".
+    ''' </summary>
+    Sub Describe(ByVal form As frm_culturalSystem, ByVal crop As String, ByVal yield As Decimal)
+        Click(form, "Button_SemisCulturePrincipale_AddSemis")
+        Click(form, "Button_Recolte_AddRecolte")
+        Choose(form, "ComboBox_SemisCulturePrincipale_EspeceSemee", crop)
+        Choose(form, "ComboBox_Recolte_EspeceRecoltee", crop)
+        Type(form, "NumericUpDown_Recolte_Rendement", yield)
+        form.ComboBoxPriceContextImputs.SelectedItem = "Moyen"
+        form.ComboBoxPriceContextHarvestSell.SelectedItem = "Moyen"
+    End Sub
+
+    ''' <summary>
+    ''' A described system saved into the first workspace with the form's save button.
+    ''' </summary>
+    Function SaveNewSystem(ByVal name As String, ByVal crop As String, ByVal yield As Decimal) As CultureSystem
+        Dim form As frm_culturalSystem = OpenNewSystem(name)
+        Describe(form, crop, yield)
+        Run(form, "ButtonSaveCulturalSystem_Click", Nothing, EventArgs.Empty)
+        Return main.getCurrentWorkSpace().getWorkSpaceCulturalSystem(name)
+    End Function
+
+    Function TempFile(ByVal extension As String) As String
+        Return Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & extension)
+    End Function
+
+End Module
