@@ -14,7 +14,7 @@ Module Program
         ' The program's folder is the tests' folder, where the build put what ships beside the exe
         ' (under the test host, Application.StartupPath is the host's own folder).
         GetType(main).GetField("repertoireEXE").SetValue(Nothing, AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c))
-        If main.FrmMain IsNot Nothing Then main.FrmMain.Dispose()
+        If main.FrmMain IsNot Nothing Then main.FrmMain.Close()
         If firstRun Then File.Delete(UsersFile)
         main.FrmMain = New frm_main
         main.FrmMain.Show()
@@ -123,6 +123,15 @@ Module Scenario
         Describe(form, crop, yield)
         Run(form, "ButtonSaveCulturalSystem_Click", Nothing, EventArgs.Empty)
         Return main.getCurrentWorkSpace().getWorkSpaceCulturalSystem(name)
+    End Function
+
+    Function FindControl(ByVal parent As Control, ByVal name As String) As Control
+        For Each child As Control In parent.Controls
+            If child.Name.StartsWith(name) Then Return child
+            Dim found As Control = FindControl(child, name)
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
     End Function
 
     Function TempFile(ByVal extension As String) As String
