@@ -584,7 +584,9 @@ Public Class frm_calculate
         Dim bitmapResult As Bitmap = currentAlsarenCalcul.getCulturalSystemsDrawing
 
         System.IO.Directory.CreateDirectory(main.repertoireEXE & "\Résultats indicateurs (excel)\")
-        bitmapResult.Save(main.repertoireEXE & "\Résultats indicateurs (excel)\" & "Description des systèmes.bmp")
+        Using bitmapFile As IO.FileStream = IO.File.Create(main.repertoireEXE & "\Résultats indicateurs (excel)\" & "Description des systèmes.bmp")
+            bitmapResult.Save(bitmapFile, Imaging.ImageFormat.Bmp)
+        End Using
 
         Dim numFichier As Integer
         Dim is_open As Boolean
