@@ -115,40 +115,33 @@ Public Class CulturalSystemTests
         Assert.Equal("Année 2 : Blé 2024", FindControl(form, "GroupBoxYearCulture_y01").Text)
     End Sub
 
-    <Fact>
-    Sub SowingTabsAreAddedAndDeleted()
+    ''' <summary>
+    ''' Two tabs added with the year's "+" button, the second deleted with its "-" button.
+    ''' </summary>
+    Private Sub AddTwoTabsAndDeleteOne(ByVal tabControl As String, ByVal addButton As String, ByVal deleteButton As String, ByVal firstTab As String, ByVal entries As Func(Of Itk, IList))
         StartProgram()
         Dim form As frm_culturalSystem = OpenNewSystem("SdC test")
-        Click(form, "Button_SemisCulturePrincipale_AddSemis")
-        Click(form, "Button_SemisCulturePrincipale_AddSemis")
-        Assert.Equal({"C. princ", "1"}, Tabs(form, "TabControl_SemisCulturePrincipale_Semis"))
-        CType(form.getControl("TabControl_SemisCulturePrincipale_Semis", 0), TabControl).SelectedIndex = 1
-        Click(form, "Button_SemisCulturePrincipale_DelSemis")
-        Assert.Single(form.currentCultureSystem.itkList(0).principalCultureSemis_itksSemisParameters)
+        Click(form, addButton)
+        Click(form, addButton)
+        Assert.Equal({firstTab, "1"}, Tabs(form, tabControl))
+        CType(form.getControl(tabControl, 0), TabControl).SelectedIndex = 1
+        Click(form, deleteButton)
+        Assert.Equal(1, entries(form.currentCultureSystem.itkList(0)).Count)
+    End Sub
+
+    <Fact>
+    Sub SowingTabsAreAddedAndDeleted()
+        AddTwoTabsAndDeleteOne("TabControl_SemisCulturePrincipale_Semis", "Button_SemisCulturePrincipale_AddSemis", "Button_SemisCulturePrincipale_DelSemis", "C. princ", Function(itk) itk.principalCultureSemis_itksSemisParameters)
     End Sub
 
     <Fact>
     Sub HarvestTabsAreAddedAndDeleted()
-        StartProgram()
-        Dim form As frm_culturalSystem = OpenNewSystem("SdC test")
-        Click(form, "Button_Recolte_AddRecolte")
-        Click(form, "Button_Recolte_AddRecolte")
-        Assert.Equal({"R. princ", "1"}, Tabs(form, "TabControl_Recolte_recoltes"))
-        CType(form.getControl("TabControl_Recolte_recoltes", 0), TabControl).SelectedIndex = 1
-        Click(form, "Button_Recolte_DelRecolte")
-        Assert.Single(form.currentCultureSystem.itkList(0).harvest_Recolts)
+        AddTwoTabsAndDeleteOne("TabControl_Recolte_recoltes", "Button_Recolte_AddRecolte", "Button_Recolte_DelRecolte", "R. princ", Function(itk) itk.harvest_Recolts)
     End Sub
 
     <Fact>
     Sub MultiYearHarvestTabsAreAddedAndDeleted()
-        StartProgram()
-        Dim form As frm_culturalSystem = OpenNewSystem("SdC test")
-        Click(form, "Button_RecoltPluriAnnuelle_Addrecolte")
-        Click(form, "Button_RecoltPluriAnnuelle_Addrecolte")
-        Assert.Equal({"R. princ", "1"}, Tabs(form, "TabControl_RecoltPluriAnnuelle_Recoltes"))
-        CType(form.getControl("TabControl_RecoltPluriAnnuelle_Recoltes", 0), TabControl).SelectedIndex = 1
-        Click(form, "Button_RecoltPluriAnnuelle_Delrecolte")
-        Assert.Single(form.currentCultureSystem.itkList(0).harvestMultiAnnual_Recolts)
+        AddTwoTabsAndDeleteOne("TabControl_RecoltPluriAnnuelle_Recoltes", "Button_RecoltPluriAnnuelle_Addrecolte", "Button_RecoltPluriAnnuelle_Delrecolte", "R. princ", Function(itk) itk.harvestMultiAnnual_Recolts)
     End Sub
 
     <Fact>
