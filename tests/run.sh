@@ -3,6 +3,7 @@
 # with the line "N passed, N failed".
 set -o pipefail
 cd "$(dirname "$0")/.."
+rm -f /tmp/calculateur-xvfb.num
 Xvfb -displayfd 3 -noreset -screen 0 1280x1024x24 > /dev/null 2>&1 3> /tmp/calculateur-xvfb.num &
 xvfb=$!
 trap 'kill $xvfb 2>/dev/null' EXIT
