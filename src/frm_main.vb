@@ -883,7 +883,7 @@ Public Class frm_main
         ' The documents folder is opened only when both attempts raised an exception.
         If checkPdfLauch = False And checkWordLauch = False Then
             ' on ouvre le dossier contenant les fichiers
-            Process.Start(main.repertoireEXE + "\Documents")
+            Shell("explorer.exe """ + main.repertoireEXE + "\Documents""", AppWinStyle.NormalFocus)
         End If
     End Sub
 
