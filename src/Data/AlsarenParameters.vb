@@ -229,14 +229,15 @@ Public Class AlsarenParameters
     End Sub
 
     ''' <summary>
-    ''' Empties every list before the formal Excel file fills them again.
+    ''' Gives every list, and irrigation, back its starting value before the formal Excel file fills
+    ''' them again.
     ''' </summary>
     Public Sub InitializeAllParameters()
+        Dim initialValues As New AlsarenParameters
         For i As Integer = 0 To excelSheets.GetLength(0) - 1
             Dim field As FieldInfo = GetType(AlsarenParameters).GetField(excelSheets(i, 1))
-            field.SetValue(Me, Activator.CreateInstance(field.FieldType))
+            field.SetValue(Me, field.GetValue(initialValues))
         Next
-        irrigation = New WorkMaterialParameters("Irrigation", "", -1, -1, -1)
     End Sub
 #End Region
 
