@@ -14,6 +14,12 @@
   <intermediateCultureIftCosts>
     <IftIntermediateCultureParameter>
       <programType>IFT herbicide</programType>
+      <cost>
+        <name>coût de l'unité d'IFT</name>
+        <value>0</value>
+        <unit>€/ha/unité d'IFT</unit>
+        <isItkParameter>false</isItkParameter>
+      </cost>
     </IftIntermediateCultureParameter>
   </intermediateCultureIftCosts>
   <worksMaterialsParameters_SoilWork>

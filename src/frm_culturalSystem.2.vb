@@ -471,11 +471,10 @@ Partial Public Class frm_culturalSystem
                             Dim speName = CType(getControl("ComboBox_SemisCulturePrincipale_EspeceSemee", itkNumber), ComboBox)
                             If Not speName Is Nothing Then
                                 Dim cmboxsText = speName.Text
-                                ' SelectedIndex = 0 needs at least one item in the species list,
-                                ' otherwise it throws. The typed text is put back straight
-                                ' afterwards.
-                                speName.SelectedIndex = 0
-                                speName.SelectedText = cmboxsText
+                                ' Clearing then selecting the same species again raises its change
+                                ' handler, which lists the year's crops in the new harvest tab.
+                                speName.SelectedIndex = -1
+                                speName.SelectedIndex = speName.FindStringExact(cmboxsText)
                             End If
                         End If
                     End If

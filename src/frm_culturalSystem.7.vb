@@ -226,7 +226,7 @@ Partial Public Class frm_culturalSystem
             Next
             currentGroupBox.Location = startPoint
             currentGroupBox.Visible = True
-            Me.Controls.Add(currentGroupBox)
+            If buttonClicked Is Nothing Then Me.Controls.Add(currentGroupBox)
             startPoint.X = startPoint.X + currentGroupBox.Width + 5
         Next
 

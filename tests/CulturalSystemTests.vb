@@ -115,18 +115,36 @@ Public Class CulturalSystemTests
         Assert.Equal("Année 2 : Blé 2024", FindControl(form, "GroupBoxYearCulture_y01").Text)
     End Sub
 
+    <Fact>
+    Sub AnIntercultureHerbicideIftSetsItsChargesFromTheShippedProgrammeCost()
+        StartProgram()
+        Dim form As frm_culturalSystem = OpenNewSystem("SdC test")
+        Type(form, "NumericUpDown_IntercultureManagement_DesherbageChimiqueIft", 1.5D)
+        Type(form, "NumericUpDown_IntercultureManagement_DesherbageChimiqueIft", 2D)
+        Assert.Equal(2, form.currentCultureSystem.itkList(0).intermediateCulture_SemisPreparation_ChimicalWeeding_IFT.value)
+        Assert.Equal(0, form.currentCultureSystem.itkList(0).intermediateCulture_SemisPreparation_ChimicalWeeding_Charges.value)
+    End Sub
+
     ''' <summary>
-    ''' Two tabs added with the year's "+" button, the second deleted with its "-" button.
+    ''' In a year sown with the second crop of the list, two tabs added with the year's "+" button,
+    ''' the second deleted with its "-" button: the crop and the year box stay as they were.
     ''' </summary>
     Private Sub AddTwoTabsAndDeleteOne(ByVal tabControl As String, ByVal addButton As String, ByVal deleteButton As String, ByVal firstTab As String, ByVal entries As Func(Of Itk, IList))
         StartProgram()
+        AddCrop("Blé")
+        AddCrop("Maïs")
         Dim form As frm_culturalSystem = OpenNewSystem("SdC test")
-        Click(form, addButton)
+        Click(form, "Button_SemisCulturePrincipale_AddSemis")
+        Choose(form, "ComboBox_SemisCulturePrincipale_EspeceSemee", "Maïs")
+        If entries(form.currentCultureSystem.itkList(0)).Count = 0 Then Click(form, addButton)
         Click(form, addButton)
         Assert.Equal({firstTab, "1"}, Tabs(form, tabControl))
         CType(form.getControl(tabControl, 0), TabControl).SelectedIndex = 1
         Click(form, deleteButton)
         Assert.Equal(1, entries(form.currentCultureSystem.itkList(0)).Count)
+        Assert.Equal("Maïs", form.currentCultureSystem.itkList(0).principalCultureSemis_itksSemisParameters(0).cultureParameters.name)
+        Assert.Equal("Maïs", form.getControl("ComboBox_SemisCulturePrincipale_EspeceSemee", 0).Text)
+        Assert.Single(form.Controls.Find("GroupBoxYearCulture_y00", False))
     End Sub
 
     <Fact>
