@@ -131,7 +131,7 @@ Partial Public Class frm_ParametersManagement
             dlgSave.Filter = "Alsaren parameters|*.sp"
             dlgSave.Title = "Save Alsaren Parameters"
             dlgSave.InitialDirectory = main.repertoireEXE & "\fichiers paramétrages"
-            dlgSave.FileName = "AlsarenParameters " & currentAlsarenParameters.version & "_" & currentAlsarenParameters.lastUserExportationFistName & "_" & currentAlsarenParameters.lastUserExportationLastName
+            dlgSave.FileName = "AlsarenParameters " & currentAlsarenParameters.version & "_" & currentAlsarenParameters.lastUserExportationFistName & "_" & currentAlsarenParameters.lastUserExportationLastName & ".sp"
 
             dlgSave.ShowDialog()
 

@@ -36,6 +36,7 @@ Partial Public Class frm_ParametersManagement
 
 
     Private Sub ButtonExportParameterToExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonExportParameterToExcel.Click
+        CreateCurrentAlsarenCultureParameters()
         Dim saveFileDialogBox As New SaveFileDialog
         saveFileDialogBox.Filter = "Excel File|*.xls"
         saveFileDialogBox.Title = "Save an Excel File"
@@ -60,9 +61,9 @@ Partial Public Class frm_ParametersManagement
         saveFileDialogBox.Filter = "Alsaren parameters|*.sp"
         saveFileDialogBox.Title = "Save Alsaren Parameters"
         saveFileDialogBox.InitialDirectory = repertoireEXE & "\fichiers paramétrages"
-        ' With version V and user names F and L, this proposes "AlsarenParameters V_F_L". The
-        ' filter adds the .sp extension.
-        saveFileDialogBox.FileName = "AlsarenParameters " & pToExport.version & "_" & pToExport.lastUserExportationFistName & "_" & pToExport.lastUserExportationLastName
+        ' With version V and user names F and L, this proposes "AlsarenParameters V_F_L.sp". The
+        ' name carries its extension, since the dot of a version such as 3.1 would stand for one.
+        saveFileDialogBox.FileName = "AlsarenParameters " & pToExport.version & "_" & pToExport.lastUserExportationFistName & "_" & pToExport.lastUserExportationLastName & ".sp"
         Dim result As DialogResult = saveFileDialogBox.ShowDialog()
         ' FileName is preset above and is not empty after a cancel, so the dialog result must be
         ' checked too.

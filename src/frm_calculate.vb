@@ -548,7 +548,7 @@ Public Class frm_calculate
             If dlgReponse = DialogResult.OK Then
                 ' Replaces the whole calculation, systems and stored parameters included. Results
                 ' are displayed as saved, without recomputing.
-                currentAlsarenCalcul = CalculateurAlsaren.Data.AlsarenCalcul.deSerialiser(openFileDialog.FileName)
+                currentAlsarenCalcul = If(CalculateurAlsaren.Data.AlsarenCalcul.deSerialiser(openFileDialog.FileName), currentAlsarenCalcul)
                 RefreshCulturalSystems()
                 DisplayIndicatorsResults()
             End If

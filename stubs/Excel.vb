@@ -2,7 +2,9 @@
 ' Excel can't be had on this machine. Only what the program calls is here: cells keep the values
 ' the program writes, formatting is accepted and ignored, SaveAs writes a real .xls file with every
 ' sheet's name and values and Open reads one back, both through NPOI. Opening any other file (the
-' results page) gives a workbook with one empty sheet named after that file, as Excel does.
+' results page) gives a workbook with one empty sheet named after that file, as Excel does. Where
+' Excel would show its window (Visible = True), the stand-in prints every open workbook's sheets,
+' their names and non-empty cells, to standard output once the program's current work is done.
 Imports System.IO
 Imports System.Runtime.InteropServices
 Imports NPOI.HSSF.UserModel
@@ -26,7 +28,7 @@ Namespace Microsoft.Office.Interop.Excel
 
     <ProgId("Excel.Application")>
     Public Class Application
-        Public Visible As Boolean
+        Private isVisible As Boolean
         Public ReadOnly Property Workbooks As Workbooks
         Friend ActiveWorkbook As Workbook
 
@@ -51,24 +53,61 @@ Namespace Microsoft.Office.Interop.Excel
                 Return ActiveWorkbook.ActiveSheet.Cells
             End Get
         End Property
+
+        ''' <summary>
+        ''' Excel draws its window when the program's current event is over, so the cells written
+        ''' after Visible is set are shown too.
+        ''' </summary>
+        Public Property Visible As Boolean
+            Get
+                Return isVisible
+            End Get
+            Set(ByVal value As Boolean)
+                If value AndAlso Not isVisible Then AddHandler Global.System.Windows.Forms.Application.Idle, AddressOf show
+                isVisible = value
+            End Set
+        End Property
+
+        Private Sub show(ByVal sender As Object, ByVal e As EventArgs)
+            RemoveHandler Global.System.Windows.Forms.Application.Idle, AddressOf show
+            For Each book As Workbook In Workbooks.openBooks
+                Console.WriteLine("Excel (stand-in) : classeur " & book.fullName)
+                For Each sheet As Worksheet In book.Worksheets
+                    Console.WriteLine("  feuille " & sheet.Name)
+                    For Each cellValue In sheet.cellValues.Where(Function(c) c.Value IsNot Nothing AndAlso c.Value.ToString() <> "")
+                        Console.WriteLine("    L" & cellValue.Key.Item1 & "C" & cellValue.Key.Item2 & " : " & cellValue.Value.ToString())
+                    Next
+                Next
+            Next
+        End Sub
     End Class
 
     Public Class Workbooks
         Public ReadOnly Property Application As Application
+        Friend ReadOnly openBooks As New List(Of Workbook)
 
         Friend Sub New(ByVal application As Application)
             Me.Application = application
         End Sub
 
         Public Function Add(Optional ByVal Template As Object = Nothing) As Workbook
-            Dim book As New Workbook(Application)
+            Dim book As New Workbook(Application) With {.fullName = "Classeur" & (openBooks.Count + 1)}
             book.Worksheets.Add()
+            openBooks.Add(book)
             Application.ActiveWorkbook = book
             Return book
         End Function
 
+        ''' <summary>
+        ''' A file that is open already gives its workbook, as in Excel.
+        ''' </summary>
         Public Function Open(ByVal Filename As String) As Workbook
-            Dim book As New Workbook(Application)
+            Dim book As Workbook = openBooks.Find(Function(b) b.fullName = Filename)
+            If book IsNot Nothing Then
+                Application.ActiveWorkbook = book
+                Return book
+            End If
+            book = New Workbook(Application) With {.fullName = Filename}
             If Path.GetExtension(Filename).ToLower = ".xls" Then
                 Using stream As New FileStream(Filename, FileMode.Open, FileAccess.Read)
                     Dim xls As New HSSFWorkbook(stream)
@@ -93,6 +132,7 @@ Namespace Microsoft.Office.Interop.Excel
             Else
                 Throw New COMException("Excel ne trouve pas le fichier : " & Filename)
             End If
+            openBooks.Add(book)
             Application.ActiveWorkbook = book
             Return book
         End Function
@@ -102,6 +142,7 @@ Namespace Microsoft.Office.Interop.Excel
         Public ReadOnly Property Application As Application
         Public ReadOnly Property Worksheets As Sheets
         Public ReadOnly Property Styles As New Styles
+        Friend fullName As String
 
         Friend Sub New(ByVal application As Application)
             Me.Application = application
@@ -115,6 +156,7 @@ Namespace Microsoft.Office.Interop.Excel
         End Property
 
         Public Sub SaveAs(ByVal Filename As Object)
+            fullName = CStr(Filename)
             Dim xls As New HSSFWorkbook()
             For Each sheet As Worksheet In Worksheets
                 Dim xlsSheet As ISheet = xls.CreateSheet(sheet.Name)

@@ -265,7 +265,12 @@ Public Class ParametersTests
         Assert.Equal({"Blé"}, exported.getCultureNameTable())
         Assert.Empty(exported.fertilizerParameters)
         Assert.Empty(exported.worksMaterialsParameters_SoilWork)
+        Assert.DoesNotContain("<irrigation>", IO.File.ReadAllText(file))
         Assert.NotNull(Parameters.getFertilizerParameters("engrais N – référence ammonitrate"))
+
+        Parameters.irrigation.CMMO.value = 12
+        Parameters.AddNewAlsarenParameters(exported)
+        Assert.Equal(12, Parameters.irrigation.CMMO.value)
     End Sub
 
     <Fact>

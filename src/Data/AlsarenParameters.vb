@@ -169,9 +169,10 @@ Public Class AlsarenParameters
     End Sub
 
     ''' <summary>
-    ''' Keeps only the user's own entries, for a user's export.
+    ''' Keeps only the user's own entries, for a user's export; a certified irrigation is left out.
     ''' </summary>
     Public Sub DeleteAdminAlsarenParameters()
+        If Not irrigation.userModification Then irrigation = Nothing
         culturesParameters.RemoveAll(Function(p) Not p.userModification)
         intermediateCulturesParameters.RemoveAll(Function(p) Not p.userModification)
         intermediateCultureIftCosts.RemoveAll(Function(p) Not p.userModification)
@@ -204,7 +205,7 @@ Public Class AlsarenParameters
         mergeParameters(worksMaterialsParameters_Harvest, newParameters.worksMaterialsParameters_Harvest, Function(p) p.workName)
         mergeParameters(worksMaterialsParameters_Grinding, newParameters.worksMaterialsParameters_Grinding, Function(p) p.workName)
         mergeParameters(fertilizerParameters, newParameters.fertilizerParameters, Function(p) p.name)
-        If Not newParameters.irrigation.userModification Then
+        If Not newParameters.isUserExportParameters AndAlso Not newParameters.irrigation.userModification Then
             irrigation = newParameters.irrigation
         End If
 

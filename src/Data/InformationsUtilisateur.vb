@@ -317,9 +317,9 @@ Public Class Users
                     Dim t1 As System.Type
                     t1 = GetType(Users)
                     Dim ser2 As New XmlSerializer(t1)
-                    Dim fs2 As New FileStream(main.repertoireEXE & "\UsersInformations.ui", FileMode.Open)
-                    objet = CType(ser2.Deserialize(fs2), Users)
-                    fs2.Close()
+                    Using fs2 As New FileStream(main.repertoireEXE & "\UsersInformations.ui", FileMode.Open)
+                        objet = CType(ser2.Deserialize(fs2), Users)
+                    End Using
                     deSerialiser = objet
                 Catch ex As Exception
                     MsgBox("Problème de lecture du fichier d'informations de l'usager : Description de l'erreur : " & vbCrLf & ex.ToString)
