@@ -160,7 +160,7 @@ Partial Public Class frm_ParametersManagement
             End If
 
             dlgOpen.InitialDirectory = main.repertoireEXE & "\fichiers paramétrages"
-            dlgOpen.Filter = "fichier de paramétrage(*.sp)|*.Sp"
+            dlgOpen.Filter = "fichier de paramétrage(*.sp)|*.sp"
             Dim dlgResult = New DialogResult
             dlgResult = dlgOpen.ShowDialog()
             If (dlgResult = System.Windows.Forms.DialogResult.OK) Then
