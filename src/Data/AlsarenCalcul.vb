@@ -318,16 +318,19 @@ Public Class AlsarenCalcul
 
         ''' <summary>
         ''' Writes the public fields (systems, parameters, name and TabLettre) as XML. On failure it
-        ''' only writes a console line, and the caller gets no signal.
+        ''' writes a console line and shows a message box.
         ''' </summary>
         Public Sub serialiser(file As String)
             Dim mySerializer As New XmlSerializer(GetType(AlsarenCalcul))
             Try
                 Dim writer As TextWriter = New StreamWriter(file)
-                mySerializer.Serialize(writer, Me)
-                writer.Close()
+                Using writer
+                    mySerializer.Serialize(writer, Me)
+                    writer.Close()
+                End Using
             Catch
                 Console.WriteLine("impossible de sérialiser les informations du calcul, erreur d'ecriture")
+                MsgBox("impossible de sérialiser les informations du calcul, erreur d'ecriture")
             End Try
 
         End Sub
@@ -345,8 +348,10 @@ Public Class AlsarenCalcul
 
                 mySerializer = New XmlSerializer(monType)
                 monFluxLecture = New FileStream(filename, FileMode.Open)
-                infos = mySerializer.Deserialize(monFluxLecture)
-                monFluxLecture.Close()
+                Using monFluxLecture
+                    infos = mySerializer.Deserialize(monFluxLecture)
+                    monFluxLecture.Close()
+                End Using
 
                 Console.WriteLine("Objet Informations du calcul chargé: " & filename)
             Catch e As Exception
@@ -393,7 +398,15 @@ Public Class AlsarenCalcul
 
             ' With an empty system list, or no visible controls, the size is 0 and the Bitmap
             ' constructor throws ArgumentException.
-            Dim bm As New Bitmap(bitmapWidth, bitmapHeigth)
+            Dim bm As Bitmap
+            Try
+                bm = New Bitmap(bitmapWidth, bitmapHeigth)
+            Catch
+                For Each shownForm As frm_culturalSystem In listFormCs
+                    shownForm.Close()
+                Next
+                Throw
+            End Try
             Dim w As Integer = 0
             For Each form As frm_culturalSystem In listFormCs
                 Dim cpt1 As Integer = -1
@@ -402,7 +415,7 @@ Public Class AlsarenCalcul
                     form.VerticalScroll.Value = 0
                     If Not (ctrl.Visible = False) Then
 
-                        If ctrl.Location.X - FrmMain.PanelMainWorkSpace.Size.Width > cpt1 Then cpt1 = ctrl.Location.X - FrmMain.PanelMainWorkSpace.Size.Width + ctrl.Size.Width
+                        If ctrl.Location.X - FrmMain.PanelMainWorkSpace.Size.Width + ctrl.Size.Width > cpt1 Then cpt1 = ctrl.Location.X - FrmMain.PanelMainWorkSpace.Size.Width + ctrl.Size.Width
                     End If
                 Next
                 For Each ctrl As Control In form.Controls
@@ -1003,7 +1016,7 @@ Public Class AlsarenCalcul
                             ' valre is this system's value as a percentage of the reference.
                             ' Example: reference 2.0 and system 1.5 give 75, shown as "- 25 %". A
                             ' system value of 2.6 gives 130, shown as "+ 30 %". When the reference
-                            ' is 0, valre stays at -1 instead of dividing.
+                            ' is 0, valre stays at -1 instead of dividing, and the percentage shows "-".
                             If Not (referenceValue = 0) Then
                                 valre = (CS.averageIndicatorsResult.getIndicator(IndicatorResultRef.resultValue.name).getResultValue() / referenceValue) * 100
                             End If
@@ -1042,6 +1055,10 @@ Public Class AlsarenCalcul
                             End If
 
 
+                            If referenceValue = 0 Then
+                                oSheet2.Range(horizontalPositionLetterPercent & verticalPosition + lineSkip + 2).Value = "-"
+                            End If
+
                             If CS.averageIndicatorsResult.getIndicator(IndicatorResultRef.resultValue.name).mobilizingUserParameters Then
                                 oSheet2.Range(horizontalPositionLetter & verticalPosition + lineSkip + 2).Font.Underline = True
                             End If
@@ -1062,8 +1079,10 @@ Public Class AlsarenCalcul
                 oSheet2.Range("A" & verticalPosition + lineSkip + 4).Font.Bold = True
                 oSheet2.Range("A" & verticalPosition + lineSkip + 4).Font.Italic = True
             Catch e As Exception
+                success = False
                 MsgBox("probleme avec l'exportation Excel des résultats du Calcul Alsaren" & vbCrLf & e.ToString())
             End Try
+            Return success
         End Function
     End Class
 
