@@ -44,7 +44,7 @@ Namespace Data
         End Function
         ''' <summary>
         ''' Sums each annual and multi-annual harvest's share of frequency × yield × PCI, divided by
-        ''' the energy cost. Returns False if anything throws.
+        ''' the energy cost. Returns False if anything throws or the energy cost is 0.
         ''' </summary>
         Public Overrides Function CalculateIndicator(ByRef indicatorsResult As IndicatorsResult, ByRef currentAlsarenCulturalSystem As CultureSystem, ByRef itk As Itk, ByRef currentAlsarenCalcul As AlsarenCalcul) As Boolean
             Dim processOk As Boolean = True
@@ -66,6 +66,7 @@ Namespace Data
                 Next
                 ' The result is written only after both loops finish. An exception inside a loop
                 ' leaves resultValue and formulaGeneral as they were.
+                If Double.IsNaN(energyEfficienceValue) OrElse Double.IsInfinity(energyEfficienceValue) Then Return False
                 resultValue.value = energyEfficienceValue
                 ' Formula text is set only on success and describes the sum computed above.
                 formulaGeneral = "somme de (Fréquence X Rendement X PCI culture) pour chaque récolte renseignée / coût énergétique"
@@ -170,6 +171,7 @@ Namespace Data
                     indicatorsResult.IFTherbicides.setResultValue(Math.Max(indicatorsResult.IFTherbicides.getResultValue(indicatorsResult.IFTherbicides), 0) + Math.Max(itk.intermediateCulture_SemisPreparation_ChimicalWeeding_Charges.getMaxValueAndZero(indicatorsResult.IFTherbicides) / itk.intermediateCulture_Implant_Parameters.cost.getMaxValueAndZero(indicatorsResult.IFTherbicides), 0))
                     indicatorsResult.IFTherbicides.formulaGeneral = indicatorsResult.IFTherbicides.formulaGeneral & " + " & itk.intermediateCulture_SemisPreparation_ChimicalWeeding_Charges.name & " / " & itk.intermediateCulture_Implant_Parameters.cost.name
                 Else
+                    iftHerbicideInterculture.value = 0
                     indicatorsResult.IFTherbicides.setResultValue(Math.Max(indicatorsResult.IFTherbicides.resultValue.getMaxValueAndZero(indicatorsResult.IFTherbicides), 0))
                 End If
                 ' This runs whichever branch was taken above, including when no interculture value
