@@ -124,9 +124,10 @@ Public Class CultureParameters
         End If
 
         'calcul du coefficient avec le pmg
-        If pmg.value <> -1 Then
+        If pmg.value <> -1 And seedCostUnit.unit.ToLower = "€/kg" Then
             ' Thousand-grain weight turns a grain count into kilograms and is skipped while it is
-            ' still -1. Example: gr/m2, €/kg, pmg 40 g gives K = 10000 * 40 / 1000000 = 0.4, so
+            ' still -1 or when the cost is already per grain count. Example: gr/m2, €/kg, pmg 40 g
+            ' gives K = 10000 * 40 / 1000000 = 0.4, so
             ' 200 grains/m2 at 0.5 €/kg costs 200 * 0.5 * 0.4 = 40 €/ha.
             coefficientK = coefficientK * pmg.value / 1000000
         End If
