@@ -426,6 +426,7 @@ Namespace Data
             If itk.itkResults.chargePhytoOthers.mobilizingUserParameters Then
                 averageResults.chargePhytoOthers.mobilizingUserParameters = True
             End If
+            averageResults.chargePhytoOthers.setResultValue(averageResults.chargePhytoOthers.getResultValue + itk.itkResults.chargePhytoOthers.getResultValue)
 
             If itk.itkResults.chargeBiologique.mobilizingUserParameters Then
                 averageResults.chargeBiologique.mobilizingUserParameters = True
@@ -505,6 +506,7 @@ Namespace Data
         averageResults.chargePhytoInsecticides.setResultValue(averageResults.chargePhytoInsecticides.getResultValue / Me.itkList.Count)
         averageResults.chargePhytoFungicides.setResultValue(averageResults.chargePhytoFungicides.getResultValue / Me.itkList.Count)
         averageResults.chargePhytoOthers.setResultValue(averageResults.chargePhytoOthers.getResultValue / Me.itkList.Count)
+        averageResults.chargeBiologique.setResultValue(averageResults.chargeBiologique.getResultValue / Me.itkList.Count)
         averageResults.chargeFertilizers.setResultValue(averageResults.chargeFertilizers.getResultValue / Me.itkList.Count)
         averageResults.chargeSeeds.setResultValue(averageResults.chargeSeeds.getResultValue / Me.itkList.Count)
         averageResults.chargeMecanicalAndLabor.setResultValue(averageResults.chargeMecanicalAndLabor.getResultValue / Me.itkList.Count)
@@ -526,11 +528,13 @@ Namespace Data
 
         Dim serializer As XmlSerializer = New XmlSerializer(GetType(CultureSystem))
         Try
-            Dim sourceStream As TextWriter = New StreamWriter(file)
-            serializer.Serialize(sourceStream, Me)
-            sourceStream.Close()
+            Using sourceStream As TextWriter = New StreamWriter(file)
+                serializer.Serialize(sourceStream, Me)
+                sourceStream.Close()
+            End Using
         Catch
             Console.WriteLine("impossible de sérialiser le système de culture, erreur d'ecriture")
+            MsgBox("impossible de sérialiser le système de culture, erreur d'ecriture")
         End Try
 
     End Sub
@@ -543,10 +547,11 @@ Namespace Data
             Dim the_type As Type = GetType(CultureSystem)
             Dim serializer As XmlSerializer = New XmlSerializer(the_type)
             ' FileMode.Open throws when the file does not exist, which is then caught below.
-            Dim source_stream As FileStream = New FileStream(filename, FileMode.Open)
             Dim obj As CultureSystem
-            obj = serializer.Deserialize(source_stream)
-            source_stream.Close()
+            Using source_stream As FileStream = New FileStream(filename, FileMode.Open)
+                obj = serializer.Deserialize(source_stream)
+                source_stream.Close()
+            End Using
             Console.WriteLine("Objet système de culture chargé: " & filename)
             Return obj
         Catch ex As Exception
