@@ -131,10 +131,12 @@ Namespace Data
             Dim isCalculOk As Boolean = True
             Dim formula As String = ""
 
+            passageNumberChimicalProtection.value = 0
+
             'Crée la variable Ninter-Pulv-1 pour le count du nombre d'imput pour la Pulverisation lors de l'application de produit chimique en vue de la préparation du semis intermédiaire
             If (itk.intermediateCulture_SemisPreparation_ChimicalWeeding_PassageNumber.value > 0) Then
-                ' Adds onto whatever passageNumberChimicalProtection already holds, which is 0 on
-                ' a new instance. A second call on the same instance adds on top of the first.
+                ' Adds onto passageNumberChimicalProtection, which is set back to 0 at the start
+                ' of each call.
                 passageNumberChimicalProtection.value += (itk.intermediateCulture_SemisPreparation_ChimicalWeeding_PassageNumber.getMaxValueAndZero(indicatorsResult.passageNumberSpray))
             End If
             formula &= " + " & itk.intermediateCulture_SemisPreparation_ChimicalWeeding_PassageNumber.name
@@ -237,6 +239,9 @@ Namespace Data
             passageNumberSemis.value = (semisCultureDouble)
             total += passageNumberSemis.value
 
+            Nbr_Bineuse.value = 0
+            Nbr_HerseEtrille.value = 0
+            Nbr_HoueRotative.value = 0
             'Nombre de passages bineuse
             If (itk.cultureProtectionMecanical_Bineuse_PassageNumber.value > 0) Then
                 Nbr_Bineuse.value = (itk.cultureProtectionMecanical_Bineuse_PassageNumber.getMaxValueAndZero(indicatorsResult.passageNumberMecanicalWork))
