@@ -315,7 +315,7 @@ Namespace Data
             tempPassageTime += indicatorsResult.passageTimeMecanicalWork.getResultValue(indicatorsResult.passageNumber)
             formulaGeneral &= indicatorsResult.passageTimeMecanicalWork.formulaGeneral
             tempPassageTime += indicatorsResult.passageTimeSpray.getResultValue(indicatorsResult.passageNumber)
-            formulaGeneral &= indicatorsResult.passageTimeSpray.formulaGeneral
+            formulaGeneral &= " + " & indicatorsResult.passageTimeSpray.formulaGeneral
 
             ' Each fertiliser time is the number of inputs times the spreading time of that input
             ' type. Unlike the annual inputs, it is set only when the count is above zero.
