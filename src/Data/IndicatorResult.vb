@@ -123,6 +123,7 @@ Public Class IndicatorResult
         ' write cell C5.
         newCultureSystemSheet.Range(alpha(initialColumn) & line).Value = getResultValue()
 
+        Return line
     End Function
 
 #End Region
@@ -296,34 +297,34 @@ Public Class IndicatorResult
 
     ''' <summary>
     ''' Flags indicatorResult when the crop parameters were changed by the user. The sentence is
-    ''' added to this instance's list without a duplicate check, so a repeated crop gives a repeated
+    ''' added to indicatorResult's list without a duplicate check, so a repeated crop gives a repeated
     ''' sentence.
     ''' </summary>
     Public Sub CheckMobilisingUserParameters(ByRef indicatorResult As IndicatorResult, ByRef cultureParameters As CultureParameters)
         If cultureParameters.userModification Then
             indicatorResult.mobilizingUserParameters = True
-            mobilizingUserParametersList.Add("La culture : " & cultureParameters.name & ", n'est pas certifiée")
+            indicatorResult.mobilizingUserParametersList.Add("La culture : " & cultureParameters.name & ", n'est pas certifiée")
         End If
     End Sub
 
     Public Sub CheckMobilisingUserParameters(ByRef indicatorResult As IndicatorResult, ByRef intermediateCultureParameters As IntermediateCultureParameters)
         If intermediateCultureParameters.userModification Then
             indicatorResult.mobilizingUserParameters = True
-            mobilizingUserParametersList.Add("L'interculture : " & intermediateCultureParameters.name & ", n'est pas certifiée")
+            indicatorResult.mobilizingUserParametersList.Add("L'interculture : " & intermediateCultureParameters.name & ", n'est pas certifiée")
         End If
     End Sub
 
     Public Sub CheckMobilisingUserParameters(ByRef indicatorResult As IndicatorResult, ByRef workParameters As WorkMaterialParameters)
         If workParameters.userModification Then
             indicatorResult.mobilizingUserParameters = True
-            mobilizingUserParametersList.Add("Le travail : " & workParameters.workName & ", n'est pas certifié")
+            indicatorResult.mobilizingUserParametersList.Add("Le travail : " & workParameters.workName & ", n'est pas certifié")
         End If
     End Sub
 
     Public Sub CheckMobilisingUserParameters(ByRef indicatorResult As IndicatorResult, ByRef iftIntermedaiteCultureParameters As IftIntermediateCultureParameter)
         If iftIntermedaiteCultureParameters.userModification Then
             indicatorResult.mobilizingUserParameters = True
-            mobilizingUserParametersList.Add("L'Ift en interculture : " & iftIntermedaiteCultureParameters.programType & ", n'est pas certifié")
+            indicatorResult.mobilizingUserParametersList.Add("L'Ift en interculture : " & iftIntermedaiteCultureParameters.programType & ", n'est pas certifié")
         End If
     End Sub
 
@@ -333,7 +334,7 @@ Public Class IndicatorResult
     Public Sub CheckMobilisingUserParameters(ByRef indicatorResult As IndicatorResult, ByRef indicatorResultParameter As IndicatorResult)
         If indicatorResultParameter.mobilizingUserParameters Then
             indicatorResult.mobilizingUserParameters = True
-            mobilizingUserParametersList.Add("Le résultat de l'indicateur : " & indicatorResultParameter.resultValue.name & ", n'est pas certifié")
+            indicatorResult.mobilizingUserParametersList.Add("Le résultat de l'indicateur : " & indicatorResultParameter.resultValue.name & ", n'est pas certifié")
         End If
     End Sub
 
