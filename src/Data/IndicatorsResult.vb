@@ -224,7 +224,7 @@ Namespace Data
 
                 '################################################################################
             Case "Efficience énergétique"
-                Return "Coût énergétique / PCI de la culture * Rendement"
+                Return "PCI de la culture * Rendement / Coût énergétique"
             Case "Bilan Bascule"
                 Return "Quantité d'azote minéral apportée + Quantité d’azote organique apportée - Rendement grain * % * %pailles exportées * coefficient d’exportation grain +pailles/fanes - Rendement grain * % * (1- %pailles exportées) * coefficient d'exportation grain + Rendement fourrage * % * coefficient d'exportation"
 
@@ -280,7 +280,7 @@ Namespace Data
             Case "CMMO Broyage Pailles Chaumes"
                 Return "Si Broyage ou rebroyage des pailles/chaumes = oui, CMMO broyage * %"
             Case "CMMO Mode Destruction Culture Intermédiaire"
-                Return "Culture Intermédiaire" & vbTab & " Si Broyage ou rebroyage des pailles/chaumes = oui,  CMMO broyage * %"
+                Return "Si Mode de destruction de la culture intermédiaire = broyage, CMMO broyage * %"
             Case "CMMO Récoltes Foin"
                 Return "Nombre de récoltes foin * CMMO récolte foin"
             Case "CMMO Récoltes Ensilage"
