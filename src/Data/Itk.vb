@@ -586,8 +586,8 @@ Namespace Data
         Dim marginDirectResult As Boolean = Me.itkResults.marginDirect.CalculateIndicator(Me.itkResults, currentAlsarenCulturalSystem, Me, currentAlsarenCalcul)
 
         ' the sustainability level
-        'calculation of Risk seed treatment
-        Me.itkResults.seedTreatment.setEntries(Me.itkResults, currentAlsarenCulturalSystem, Me, currentAlsarenCalcul)
+        'calculation of passage time
+        Me.itkResults.passageTime.setEntries(Me.itkResults, currentAlsarenCulturalSystem, Me, currentAlsarenCalcul)
 
         'Time Number 
         Dim passageTimeResult As Boolean = Me.itkResults.passageTime.CalculateIndicator(Me.itkResults, currentAlsarenCulturalSystem, Me, currentAlsarenCalcul)
@@ -901,13 +901,13 @@ Namespace Data
         ' element.
         Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(Itk))
         Try
-            ' On any failure the method only writes a line to the console; the caller gets no
-            ' exception and no return value telling it the file was not written.
-            Dim writer As System.IO.TextWriter = New System.IO.StreamWriter(file)
-            serializer.Serialize(writer, Me)
-            writer.Close()
+            ' On any failure the method writes a line to the console and shows a message box.
+            Using writer As System.IO.TextWriter = New System.IO.StreamWriter(file)
+                serializer.Serialize(writer, Me)
+            End Using
         Catch
             Console.WriteLine("impossible de sérialiser L'itinéraire technique, erreur d'ecriture")
+            MsgBox("impossible de sérialiser L'itinéraire technique, erreur d'ecriture")
         End Try
     End Sub
 
@@ -926,8 +926,11 @@ Namespace Data
 
             Dim serializer As New System.Xml.Serialization.XmlSerializer(itk_type)
             fs = New IO.FileStream([filename], IO.FileMode.Open)
-            localstorage = DirectCast(serializer.Deserialize(fs), Itk)
-            fs.Close()
+            Try
+                localstorage = DirectCast(serializer.Deserialize(fs), Itk)
+            Finally
+                fs.Close()
+            End Try
 
             Console.WriteLine("Objet Itk chargé: " & [filename])
         Catch ex As Exception
