@@ -68,9 +68,9 @@ Public Class Frm_userAdministration
         Dim userChoosenInformations As New UserInformations
 
         For Each User As UserInformations In Main.users.getUsersList
-            ' A user matches when both names appear in the listed text; if several match, the last
-            ' one in the list is used.
-            If Me.ListBoxUser.SelectedItem.ToString.Contains(User.getUserPersonalData.getName) And Me.ListBoxUser.SelectedItem.ToString.Contains(User.getUserPersonalData.getFirstName) Then
+            ' A user matches when the listed text equals "first name + space + name"; if several
+            ' match, the last one in the list is used.
+            If Me.ListBoxUser.SelectedItem.ToString = User.getUserPersonalData.getFirstName & " " & User.getUserPersonalData.getName Then
                 userChoosenInformations = User
             End If
         Next
@@ -87,7 +87,7 @@ Public Class Frm_userAdministration
             Dim userToBeDeleted As New UserInformations
 
             For Each User As UserInformations In Main.users.getUsersList
-                If Me.ListBoxUser.SelectedItem.ToString.Contains(User.getUserPersonalData.getName) And Me.ListBoxUser.SelectedItem.ToString.Contains(User.getUserPersonalData.getFirstName) Then
+                If Me.ListBoxUser.SelectedItem.ToString = User.getUserPersonalData.getFirstName & " " & User.getUserPersonalData.getName Then
                     userToBeDeleted = User
                 End If
             Next
