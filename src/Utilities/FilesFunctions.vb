@@ -249,7 +249,7 @@ Public Class FilesFunctions
             Do While i < lg
                 car = Convert.ToString(Hex(i))
                 str = ""
-                Select Case car
+                Select Case car.ToUpperInvariant()
 
                     Case "A"
                         str += convDecBin(10)
@@ -270,7 +270,7 @@ Public Class FilesFunctions
                         str += convDecBin(15)
 
                     Case Else
-                        ' Only digits and uppercase A to F are mapped. Any other character goes to
+                        ' Only digits and letters A to F, in either case, are mapped. Any other character goes to
                         ' Convert.ToInt32, which accepts only numeric text.
                         str += convDecBin(Convert.ToInt32(car))
 
