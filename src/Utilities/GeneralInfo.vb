@@ -20,7 +20,7 @@ Namespace Utilities
             Try
                 ' Double.Parse uses the current culture, so an exception here means that culture
                 ' rejects "1.666" as written.
-                ddTest = Double.Parse(testString)
+                ddTest = Double.Parse(testString, System.Globalization.NumberStyles.Float)
                 result = True
             Catch ex As Exception
                 result = False
@@ -119,7 +119,12 @@ Namespace Utilities
             ' Shell returns the process ID of the started sc command. Its output appears in its
             ' own window and is not read here.
             Dim theProcess As Integer = Shell("sc query type= service state= all", AppWinStyle.MinimizedFocus)
-            Dim osProcess As Process = Process.GetProcessById(theProcess)
+            Dim osProcess As Process = Nothing
+            Try
+                osProcess = Process.GetProcessById(theProcess)
+            Catch ex As ArgumentException
+                osProcess = Nothing
+            End Try
 
         End Sub
 
@@ -153,6 +158,11 @@ Namespace Utilities
             ElseIf strADMVERSION.ToString() = "5" And strBuildNumberVersion.ToString() = "1" Then
                 strOSVersion = "Version 32 Bit"
             ElseIf strADMVERSION >= 6 Then
+                If IntPtr.Size = 8 OrElse Not String.IsNullOrEmpty(Environment.GetEnvironmentVariable("PROCESSOR_ARCHITEW6432")) Then
+                    strOSVersion = "Version 64 Bit"
+                Else
+                    strOSVersion = "Version 32 Bit"
+                End If
             Else
                 strOSVersion = "Bit Version Unknown"
             End If
