@@ -74,6 +74,7 @@ Partial Public Class frm_ParametersManagement
         cpmbo_uniteSemisCout.Items.Add("€/150 000 gr")
         cpmbo_uniteSemisCout.Items.Add("€/300 000 gr")
         cpmbo_uniteSemisCout.Items.Add("€/1 million de gr")
+        cpmbo_uniteSemisCout.Items.Add("NR")
         Dim uniteSemisCout As New DataGridViewColumn(cpmbo_uniteSemisCout)
         uniteSemisCout.Name = culture.seedCostUnit.name
         uniteSemisCout.HeaderText = culture.seedCostUnit.name
