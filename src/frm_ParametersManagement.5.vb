@@ -138,13 +138,13 @@ Partial Public Class frm_ParametersManagement
             Dim cellModification As Boolean = False
             For Each cell As DataGridViewCell In row.Cells
                 Dim header As String = DataGridViewCulturesParameters.Columns(cell.ColumnIndex).HeaderText
-                ' For every cell, the modification info is first reset from the stored culture of
-                ' that name, or set to True when no such culture exists. The comparisons further
-                ' down may then set it to True.
+                ' For every cell, the modification info keeps a True already set for this row and
+                ' otherwise takes the flag of the stored culture of that name, or is set to True
+                ' when no such culture exists. The comparisons further down may then set it to True.
                 If currentAlsarenParameters.getCultureParameters(cultureParameters.name) Is Nothing Then
                     cultureParameters.setModificationInformations(True, Date.Now, main.users.getCurrentUser.getCompleteNameAndAdmin)
                 Else
-                    cultureParameters.setModificationInformations(currentAlsarenParameters.getCultureParameters(cultureParameters.name).userModification, Date.Now, main.users.getCurrentUser.getCompleteNameAndAdmin)
+                    cultureParameters.setModificationInformations(cultureParameters.userModification Or currentAlsarenParameters.getCultureParameters(cultureParameters.name).userModification, Date.Now, main.users.getCurrentUser.getCompleteNameAndAdmin)
                 End If
                 ' The selection column carries no parameter. It is skipped whatever its case and
                 ' with or without the accent.
@@ -154,6 +154,8 @@ Partial Public Class frm_ParametersManagement
                     cultureParameters.name = cell.Value
                     If currentAlsarenParameters.getCultureParameters(cultureParameters.name) Is Nothing Then
                         cultureParameters.setModificationInformations(True, Date.Now, main.users.getCurrentUser.getCompleteNameAndAdmin)
+                    Else
+                        cultureParameters.setModificationInformations(currentAlsarenParameters.getCultureParameters(cultureParameters.name).userModification, Date.Now, main.users.getCurrentUser.getCompleteNameAndAdmin)
                     End If
                     Continue For
                 ElseIf header = "cultures fourragères annuelles/pluriannuelles" Then
@@ -255,10 +257,10 @@ Partial Public Class frm_ParametersManagement
 
     Private Sub ButtonModifyIntermediateCulture_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonModifyIntermediateCulture.Click
         GroupBoxAddModifyIntermediateCulture.Enabled = True
-        ' Looks up main.users.getCurrentUser.alsarenParameters rather than currentAlsarenParameters.
+        ' Looks up currentAlsarenParameters, the working set shown in the list.
         ' SelectedItems(0) needs a selection; the timer enables this button only when exactly one
         ' item is selected.
-        Dim intermediateCultureParameters As Data.IntermediateCultureParameters = main.users.getCurrentUser.alsarenParameters.getIntermediateCultureParameters(ListViewIntermediateCulturesParameters.SelectedItems(0).SubItems(0).Text)
+        Dim intermediateCultureParameters As Data.IntermediateCultureParameters = currentAlsarenParameters.getIntermediateCultureParameters(ListViewIntermediateCulturesParameters.SelectedItems(0).SubItems(0).Text)
         TextBoxIntermediateCUltureName.Text = intermediateCultureParameters.name
         ' Assigning a Value outside the control's Minimum..Maximum range throws
         ' ArgumentOutOfRangeException.
@@ -267,8 +269,8 @@ Partial Public Class frm_ParametersManagement
 
     Private Sub ButtonDelIntermediateCulture_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDelIntermediateCulture.Click
         ' The entry is found by the name in the first column and removed by reference from the
-        ' profile's list. If no entry matches, nothing is removed.
-        main.users.getCurrentUser.alsarenParameters.intermediateCulturesParameters.Remove(main.users.getCurrentUser.alsarenParameters.getIntermediateCultureParameters(ListViewIntermediateCulturesParameters.SelectedItems(0).SubItems(0).Text))
+        ' working list. If no entry matches, nothing is removed.
+        currentAlsarenParameters.intermediateCulturesParameters.Remove(currentAlsarenParameters.getIntermediateCultureParameters(ListViewIntermediateCulturesParameters.SelectedItems(0).SubItems(0).Text))
         RefreshIntermediateCulturesParameters()
         userModificationSinceSave = True
     End Sub
@@ -285,7 +287,7 @@ Partial Public Class frm_ParametersManagement
 
     Private Sub ButtonValidateAddIntermediateCUlture_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonValidateAddIntermediateCUlture.Click
         ' The typed name decides between adding a new entry and overwriting an existing one.
-        If main.users.getCurrentUser.alsarenParameters.getIntermediateCultureParameters(TextBoxIntermediateCUltureName.Text) Is Nothing Then
+        If currentAlsarenParameters.getIntermediateCultureParameters(TextBoxIntermediateCUltureName.Text) Is Nothing Then
             'cas d'un nouveau paramétrage
             Dim intermediateCultureParameters As New Data.IntermediateCultureParameters
             ' A new entry is marked as user-made with the current user, so its author can later
@@ -298,7 +300,7 @@ Partial Public Class frm_ParametersManagement
             setEmptyIntermediateCultureGroupBox()
         Else
 
-            Dim intermediateCultureParameters As Data.IntermediateCultureParameters = main.users.getCurrentUser.alsarenParameters.getIntermediateCultureParameters(TextBoxIntermediateCUltureName.Text)
+            Dim intermediateCultureParameters As Data.IntermediateCultureParameters = currentAlsarenParameters.getIntermediateCultureParameters(TextBoxIntermediateCUltureName.Text)
             ' Overwriting is allowed only for a user-made entry or for an administrator. Only the
             ' cost changes; the name stays as it was.
             If intermediateCultureParameters.userModification Or main.users.getCurrentUser.isAdministrateur Then
