@@ -17,6 +17,7 @@ Partial Public Class frm_ParametersManagement
             Return
         End If
         Dim frmMT As New frm_workParameters(currentWork, New List(Of WorkMaterialParameters), canModifyName)
+        frmMT.ShowDialog()
 
         If currentWork.isDifferentThan(currentWorkClone) = True Then
             currentWork.setModificationInformations(True, DateTime.Now, main.users.getCurrentUser.getCompleteNameAndAdmin)
@@ -25,7 +26,6 @@ Partial Public Class frm_ParametersManagement
             currentWork = currentWorkClone
         End If
 
-        frmMT.ShowDialog()
     End Sub
     Private Sub ButtonSoilWorkModifyWork_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonSoilWorkModifyWork.Click
         ' A row must be selected first. SelectedItems(0) throws ArgumentOutOfRangeException when
@@ -133,9 +133,9 @@ Partial Public Class frm_ParametersManagement
             dlgSave.InitialDirectory = main.repertoireEXE & "\fichiers paramétrages"
             dlgSave.FileName = "AlsarenParameters " & currentAlsarenParameters.version & "_" & currentAlsarenParameters.lastUserExportationFistName & "_" & currentAlsarenParameters.lastUserExportationLastName & ".sp"
 
-            dlgSave.ShowDialog()
+            Dim dlgSaveResult As System.Windows.Forms.DialogResult = dlgSave.ShowDialog()
 
-            If dlgSave.FileName <> "" Then 'Save de parameters in the repertory in case of crash of the computer
+            If dlgSaveResult = System.Windows.Forms.DialogResult.OK AndAlso dlgSave.FileName <> "" Then 'Save de parameters in the repertory in case of crash of the computer
                 MsgBox(dlgSave.FileName)
                 currentAlsarenParameters.serialiserFromPath(dlgSave.FileName)
             End If
@@ -335,7 +335,7 @@ Partial Public Class frm_ParametersManagement
             iColumnCount = 0
             For Each oDataColumn In dt2.Columns
                 iColumnCount = iColumnCount + 1
-                oSheet.Cells(arCounterSearch + 1, iColumnCount).Style.HorizontalAlignment = System.Windows.Forms.HorizontalAlignment.Center
+                oSheet.Cells(arCounterSearch + 1, iColumnCount).HorizontalAlignment = Excel.XlHAlign.xlHAlignCenter
                 If odataRow2(oDataColumn.ColumnName) = "PaleGreen" Then
                     ' ToOle converts the colour to the OLE colour integer that Interior.Color
                     ' takes. Only PaleGreen and LightCoral are kept; every other cell becomes
@@ -361,9 +361,16 @@ Partial Public Class frm_ParametersManagement
         Try
             testFile = File.OpenWrite(Repertoire)
             testFile.Close()
+            SaveOk = True
         Catch ex As Exception
             SaveOk = False
+            MsgBox("Impossible d'enregistrer le fichier : " & Repertoire & vbCrLf & ex.Message)
         End Try
+        If Not SaveOk Then
+            oWb.Close(False)
+            oXL.Quit()
+            Exit Sub
+        End If
         If System.IO.File.Exists(Repertoire) Then
             ' The existing file is deleted first so that SaveAs writes to a free path.
             System.IO.File.Delete(Repertoire)
@@ -469,9 +476,14 @@ Partial Public Class frm_ParametersManagement
 
         If selectedCulture Is Nothing Then
             MsgBox("La culture sélectionnée n'appartient pas encore aux paramètres du Calculateur")
-            ' The grid row removed here is the first selected row, not the row found from the
-            ' checked name.
-            DataGridViewCulturesParameters.Rows.Remove(DataGridViewCulturesParameters.SelectedRows(0))
+            ' The grid row removed here is the first checked row whose name has no culture in the
+            ' parameters.
+            For Each row As DataGridViewRow In DataGridViewCulturesParameters.Rows
+                If row.Cells(0).Value = True AndAlso currentAlsarenParameters.getCultureParameters(CType(row.Cells(1).Value, String)) Is Nothing Then
+                    DataGridViewCulturesParameters.Rows.Remove(row)
+                    Exit For
+                End If
+            Next row
         ElseIf selectedCulture.userModification Or main.users.getCurrentUser.isAdministrateur Then
             If MessageBox.Show("Etes-vous sûr de vouloir supprimer la culture : " & selectedCulture.name & " ?", "Suppression d'une culture", System.Windows.Forms.MessageBoxButtons.YesNo, System.Windows.Forms.MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
                 ' Row deletion is allowed only while the culture is removed and the grid rebuilt;

@@ -18,6 +18,7 @@ Namespace Microsoft.Office.Interop.Excel
     End Enum
 
     Public Enum XlHAlign
+        xlHAlignCenter = -4108
         xlHAlignGeneral = 1
     End Enum
 
@@ -67,6 +68,10 @@ Namespace Microsoft.Office.Interop.Excel
                 isVisible = value
             End Set
         End Property
+
+        Public Sub Quit()
+            Workbooks.openBooks.Clear()
+        End Sub
 
         Private Sub show(ByVal sender As Object, ByVal e As EventArgs)
             RemoveHandler Global.System.Windows.Forms.Application.Idle, AddressOf show
@@ -175,6 +180,10 @@ Namespace Microsoft.Office.Interop.Excel
             Using stream As New FileStream(CStr(Filename), FileMode.Create)
                 xls.Write(stream)
             End Using
+        End Sub
+
+        Public Sub Close(Optional ByVal SaveChanges As Object = Nothing)
+            Application.Workbooks.openBooks.Remove(Me)
         End Sub
     End Class
 
