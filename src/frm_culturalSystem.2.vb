@@ -434,7 +434,11 @@ Partial Public Class frm_culturalSystem
                             ' and year; if getControl finds none it returns Nothing and the Clear
                             ' call fails.
                             displayTabControl = getControl(ctrlGroupBox.Name, itkNumber)
+                            Dim oldPages = displayTabControl.TabPages.Cast(Of TabPage)().ToList()
                             displayTabControl.TabPages.Clear()
+                            For Each oldPage As TabPage In oldPages
+                                oldPage.Dispose()
+                            Next
                             refreshTabs = True
                         End If
                     End If
