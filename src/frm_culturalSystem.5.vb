@@ -17,7 +17,8 @@ Partial Public Class frm_culturalSystem
 
     Private Sub DisplayItkPbToUser(ByRef numericUpDown As Control, ByRef maxValue As Double)
 
-        If numericUpDown.Text > maxValue And Not userMessageControlPb.Contains(numericUpDown.Name) Then
+        Dim enteredValue As Double
+        If Double.TryParse(numericUpDown.Text, enteredValue) AndAlso enteredValue > maxValue And Not userMessageControlPb.Contains(numericUpDown.Name) Then
             MsgBox("Attention : la valeur saisie : " & numericUpDown.Text & " , n'est pas dans l'intervalle de validité ( 0 -> " & maxValue & " ) définie pour ce critère.")
             ' Recording the name limits the warning to one showing per control while this list
             ' lives.
