@@ -72,7 +72,7 @@ Partial Public Class frm_culturalSystem
             Dim year As Integer = 0
             Dim substrToInt32 As String = controlName.Substring(controlName.LastIndexOf("_tb") + 3, 2)
             Integer.TryParse(substrToInt32, year)
-            Return substrToInt32
+            Return year
 
         Else
             Return 999
