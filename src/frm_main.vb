@@ -120,18 +120,22 @@ Public Class frm_main
     Private Sub ButtonUserChoicDescription_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonUserChoicDescription.Click
         ' SelectedItems(0) requires a selection. The timer enables this button only when exactly
         ' one system is selected in a selected workspace.
-        Me.DisplayFrmCulturalSystem(main.getCurrentWorkSpace().getWorkSpaceCulturalSystem(ListBoxWorkSpaceCulturalSystem.SelectedItems(0)), frm_culturalSystem.getAllCategories())
+        If closeChildrenFrame() Then
+            Me.DisplayFrmCulturalSystem(main.getCurrentWorkSpace().getWorkSpaceCulturalSystem(ListBoxWorkSpaceCulturalSystem.SelectedItems(0)), frm_culturalSystem.getAllCategories())
 
-        ' Highlights the description mode and greys out the other two mode buttons.
-        ButtonUserChoicDescription.BackColor = System.Drawing.Color.GreenYellow()
-        ButtonUserChoicEvaluation.BackColor = System.Drawing.Color.LightGray
-        ButtonUserChoicAlsarenParameters.BackColor = System.Drawing.Color.LightGray
+            ' Highlights the description mode and greys out the other two mode buttons.
+            ButtonUserChoicDescription.BackColor = System.Drawing.Color.GreenYellow()
+            ButtonUserChoicEvaluation.BackColor = System.Drawing.Color.LightGray
+            ButtonUserChoicAlsarenParameters.BackColor = System.Drawing.Color.LightGray
+        End If
     End Sub
 
     Private Sub ButtonCulturalSystemVisualisation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCulturalSystemVisualisation.Click
-        Me.DisplayFrmCulturalSystem(main.getCurrentWorkSpace().getWorkSpaceCulturalSystem(ListBoxWorkSpaceCulturalSystem.SelectedItems(0)), frm_culturalSystem.getAllCategories())
-        ButtonUserChoicDescription.BackColor = System.Drawing.Color.GreenYellow()
-        ButtonUserChoicEvaluation.BackColor = System.Drawing.Color.LightGray
+        If closeChildrenFrame() Then
+            Me.DisplayFrmCulturalSystem(main.getCurrentWorkSpace().getWorkSpaceCulturalSystem(ListBoxWorkSpaceCulturalSystem.SelectedItems(0)), frm_culturalSystem.getAllCategories())
+            ButtonUserChoicDescription.BackColor = System.Drawing.Color.GreenYellow()
+            ButtonUserChoicEvaluation.BackColor = System.Drawing.Color.LightGray
+        End If
     End Sub
     ''' <summary>
     ''' The save prompts run first. The evaluation form opens and its button is highlighted only if
@@ -428,7 +432,9 @@ Public Class frm_main
     End Sub
 
     Private Sub ButtonAddCulturalSystem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonNewCulturalSystem.Click
-        DisplayFrmCulturalSystem()
+        If closeChildrenFrame() Then
+            DisplayFrmCulturalSystem()
+        End If
 
     End Sub
 
@@ -546,7 +552,7 @@ Public Class frm_main
     ''' <summary>
     ''' The enabled state of the buttons is recomputed on every tick from the current selections and
     ''' from the first MDI child only. When systems are selected but no child is open, the transfer
-    ''' button keeps whatever state it had before.
+    ''' button is disabled.
     ''' </summary>
     Private Sub TimerRefreshButton_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerRefreshButton.Tick
         ' cette fonction est executée à chaque tick du timer : elle permet de verifier en temps réel l'état du formulaire
@@ -564,6 +570,8 @@ Public Class frm_main
                 Else
                     Me.ButtonCulturalSystemTransfert.Enabled = False
                 End If
+            Else
+                Me.ButtonCulturalSystemTransfert.Enabled = False
             End If
 
 
@@ -627,8 +635,7 @@ Public Class frm_main
                 Me.ButtonUserChoicDescription.Enabled = False
 
             End If
-            ' When a child is open, duplication depends only on the list being non-empty. Without
-            ' a child, it requires exactly one selected system.
+            ' Duplication requires exactly one selected system, whether or not a child is open.
             If Me.MdiChildren.Count > 0 Then  'une fenetre fille existe
 
                 If Me.ListBoxWorkSpaceCulturalSystem.Items.Count = 0 Then ' aucun system de culture existe dans l'espace de travail actuel
@@ -643,7 +650,7 @@ Public Class frm_main
                     'on peut importer de systèmes de culture à partir de system
                     Me.ButtonImportCulturalSystem.Enabled = True
                     'on peut dupliquer un système de culture
-                    Me.ButtonDuplicateCulturalSystem.Enabled = True
+                    Me.ButtonDuplicateCulturalSystem.Enabled = (Me.ListBoxWorkSpaceCulturalSystem.SelectedItems.Count = 1)
                 End If
 
 
@@ -829,7 +836,7 @@ Public Class frm_main
 
     Private Sub ListBoxWorkSpaceCulturalSystem_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBoxWorkSpaceCulturalSystem.DoubleClick
         ' A double-click opens a system only when exactly one is selected.
-        If Me.ListBoxWorkSpaceCulturalSystem.SelectedItems.Count = 1 Then    'double click (equivaut au bouton de visualisation d'un système de culture)
+        If Me.ListBoxWorkSpaceCulturalSystem.SelectedItems.Count = 1 AndAlso closeChildrenFrame() Then    'double click (equivaut au bouton de visualisation d'un système de culture)
             Me.DisplayFrmCulturalSystem(main.getCurrentWorkSpace().getWorkSpaceCulturalSystem(ListBoxWorkSpaceCulturalSystem.SelectedItems(0)), frm_culturalSystem.getAllCategories())
             ButtonUserChoicDescription.BackColor = Color.GreenYellow
             ButtonUserChoicEvaluation.BackColor = Color.LightGray
@@ -856,7 +863,9 @@ Public Class frm_main
             Dim file As String = main.repertoireEXE + "\Documents\NOTICE DU CALCULATEUR ALSAREN V2.0.pdf"
             ' A null verb uses the file's default action. A show command of 1 opens the window in
             ' its normal state.
-            ShellExecute(Me.Handle.ToInt32(), Nothing, file, "", Nothing, 1)
+            If ShellExecute(Me.Handle.ToInt32(), Nothing, file, "", Nothing, 1) <= 32 Then
+                checkPdfLauch = False
+            End If
 
         Catch ex As Exception
             MsgBox("le fichier '.pdf' n'a pas pu s'ouvrir automatiquement, vous ne devez pas posséder Adobe Reader." + vbNewLine + _
@@ -880,7 +889,7 @@ Public Class frm_main
             checkWordLauch = False
         End Try
 
-        ' The documents folder is opened only when both attempts raised an exception.
+        ' The documents folder is opened only when both attempts failed.
         If checkPdfLauch = False And checkWordLauch = False Then
             ' on ouvre le dossier contenant les fichiers
             Shell("explorer.exe """ + main.repertoireEXE + "\Documents""", AppWinStyle.NormalFocus)
@@ -906,22 +915,26 @@ Public Class frm_main
     ''' </summary>
     Private Sub ButtonUserChoicAlsarenParameters_Click(sender As System.Object, e As System.EventArgs) Handles ButtonUserChoicAlsarenParameters.Click
         ' on change l'affichage coté bouton
-        DisplayFrmParameters()
-        ButtonUserChoicDescription.BackColor = System.Drawing.Color.LightGray()
-        ButtonUserChoicEvaluation.BackColor = System.Drawing.Color.LightGray
-        ButtonUserChoicAlsarenParameters.BackColor = System.Drawing.Color.GreenYellow
+        If closeChildrenFrame() Then
+            DisplayFrmParameters()
+            ButtonUserChoicDescription.BackColor = System.Drawing.Color.LightGray()
+            ButtonUserChoicEvaluation.BackColor = System.Drawing.Color.LightGray
+            ButtonUserChoicAlsarenParameters.BackColor = System.Drawing.Color.GreenYellow
+        End If
 
 
     End Sub
 
     ''' <summary>
-    ''' Same behaviour as the parameters button: children are closed without prompts and the
+    ''' Same behaviour as the parameters button: unsaved children are offered a save and the
     ''' parameters mode is highlighted.
     ''' </summary>
     Private Sub LinkLabelSofwareParametersVersion_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelSofwareParametersVersion.LinkClicked
-        DisplayFrmParameters()
-        ButtonUserChoicDescription.BackColor = System.Drawing.Color.LightGray()
-        ButtonUserChoicEvaluation.BackColor = System.Drawing.Color.LightGray
-        ButtonUserChoicAlsarenParameters.BackColor = System.Drawing.Color.GreenYellow
+        If closeChildrenFrame() Then
+            DisplayFrmParameters()
+            ButtonUserChoicDescription.BackColor = System.Drawing.Color.LightGray()
+            ButtonUserChoicEvaluation.BackColor = System.Drawing.Color.LightGray
+            ButtonUserChoicAlsarenParameters.BackColor = System.Drawing.Color.GreenYellow
+        End If
     End Sub
 End Class
