@@ -54,6 +54,7 @@ Public Class frm_report
         If path.Contains(".txt") Then
             Dim rep As New StreamReader(path)
             Me.RichTextBoxReport.Text = FilesFunctions.convertHTMLwithEmphasis(rep.ReadToEnd)
+            rep.Close()
             Me.PictureBoxReport.Visible = False
             Me.RichTextBoxReport.Visible = True
         ElseIf path.Contains(".rtf") Then
@@ -71,6 +72,8 @@ Public Class frm_report
 
     Public Sub displayReport(ByVal report As System.IO.StreamReader)
         Me.RichTextBoxReport.Text = report.ReadToEnd
+        Me.RichTextBoxReport.Visible = True
+        Me.PictureBoxReport.Visible = False
     End Sub
 
     ''' <summary>
