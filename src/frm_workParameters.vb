@@ -22,7 +22,7 @@ Public Class frm_workParameters
         Me.currentWorkParameter = currentWorkParameter
         TextBoxWorkName.Text = Me.currentWorkParameter.workName
         If Not canModifyWorkName Then
-            TextBoxWorkName.Enabled = True
+            TextBoxWorkName.Enabled = False
         End If
         TextBoxMaterialName.Text = Me.currentWorkParameter.materialName
         NumericUpDownCMMO.Value = Me.currentWorkParameter.CMMO.value
