@@ -241,10 +241,9 @@ Public Class Users
         '</summary>
         Public Sub selectUser(ByVal userName As String)
             For Each user As UserInformations In usersList
-                ' This matches when the given text contains the user's last name, not when the two
-                ' are equal. A user with an empty name matches any text, so more than one user can
-                ' end up current. Every user that does not match is cleared.
-                If userName.Contains(user.getUserPersonalData.getName) Then
+                ' This matches when the given text is the listed "first name + space + name", or the
+                ' name alone. Every user that does not match is cleared.
+                If userName = user.getUserPersonalData.getFirstName & " " & user.getUserPersonalData.getName OrElse userName = user.getUserPersonalData.getName Then
                     user.setIsCurrentUser(True)
                 Else
                     user.setIsCurrentUser(False)
