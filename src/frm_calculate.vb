@@ -338,6 +338,9 @@ Public Class frm_calculate
                             subItem2.Text = Math.Round(culturalSystem.averageIndicatorsResult.getIndicator(indicator.resultValue.name).getResultValue, 0) & " (+ " & Math.Round(relativecurrentValue - 100, 0) & " %)"
                         End If
                     End If
+                    If relativeValue = 0 Then
+                        subItem2.Text = subItem2.Text.Remove(subItem2.Text.IndexOf(" (")) & " (-)"
+                    End If
 
                     'Ajout du sub item
                     listViewItem.SubItems.Add(subItem2)
