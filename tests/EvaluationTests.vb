@@ -163,4 +163,18 @@ Public Class EvaluationTests
         Assert.Contains("Blé", calculate.currentAlsarenCalcul.getTalbezoValidationSentence())
     End Sub
 
+    <Fact>
+    Sub TheMeanOfASystemTakesEveryChargeOfEveryYear()
+        Dim system As New CultureSystem
+        For Each charge As Double In {10, 30}
+            Dim year As New Itk()
+            year.itkResults.chargePhytoOthers.setResultValue(charge)
+            year.itkResults.chargeBiologique.setResultValue(charge)
+            system.itkList.Add(year)
+        Next
+        Dim mean As IndicatorsResult = system.CalculAverageIndicatorResults()
+        Assert.Equal(20, mean.chargePhytoOthers.getResultValue())
+        Assert.Equal(20, mean.chargeBiologique.getResultValue())
+    End Sub
+
 End Class

@@ -309,4 +309,18 @@ Public Class ParametersTests
         Assert.Throws(Of FormatException)(Function() DataImport.DataImportExcel.importAlsarenInitialParameters(file, New AlsarenParameters))
     End Sub
 
+    <Fact>
+    Sub APricePerGrainCountLeavesTheThousandGrainWeightOutOfK()
+        StartProgram()
+        Dim form As frm_ParametersManagement = OpenParameters()
+        Run(form, "ButtonCultureParameterAdd_Click", Nothing, EventArgs.Empty)
+        Dim row As DataGridViewRow = CropRow(form, "new culture")
+        row.Cells(1).Value = "Maïs"
+        row.Cells(Column(form, "Unité de densité de semis")).Value = "gr/ha"
+        row.Cells(Column(form, "coût semence (unité)")).Value = "€/50 000 gr"
+        row.Cells(Column(form, "Poids de Mille Grains")).Value = "300"
+        form.CreateCurrentAlsarenCultureParameters()
+        Assert.Equal(1 / 50000, form.currentAlsarenParameters.getCultureParameters("Maïs").coefficientSeedCostK.value)
+    End Sub
+
 End Class

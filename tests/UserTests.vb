@@ -77,4 +77,18 @@ Public Class UserTests
         Assert.Equal("utilisateur : shared user", main.FrmMain.LinkLabelUserName.Text)
     End Sub
 
+    <Fact>
+    Sub OfTwoUsersWithTheSameNameOnlyTheSelectedOneBecomesCurrent()
+        StartProgram()
+        Dim marie As UserInformations = AddMarie()
+        Dim paul As New UserInformations
+        Validate(paul, False, "Paul", "Durand").Close()
+        Dim administration As New Frm_userAdministration()
+        administration.Show()
+        administration.ListBoxUser.SelectedItem = "Paul Durand"
+        Run(administration, "ButtonSelectUser_Click", Nothing, EventArgs.Empty)
+        Assert.True(paul.getIsCurrentUser)
+        Assert.False(marie.getIsCurrentUser)
+    End Sub
+
 End Class
