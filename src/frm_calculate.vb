@@ -725,9 +725,16 @@ Public Class frm_calculate
             Try
                 stream_test = IO.File.OpenWrite(fileName)
                 stream_test.Close()
+                is_writable = True
             Catch ex As Exception
                 is_writable = False
+                MsgBox("Impossible d'enregistrer le fichier : " & fileName & vbCrLf & ex.Message)
             End Try
+            If Not is_writable Then
+                excelWorkBook.Close(False)
+                excel.Quit()
+                Exit Sub
+            End If
             ' Deleting first means SaveAs writes to a free path instead of meeting an existing
             ' file.
             If IO.File.Exists(fileName) Then
