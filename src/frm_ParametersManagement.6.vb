@@ -479,7 +479,7 @@ Partial Public Class frm_ParametersManagement
             ' The grid row removed here is the first checked row whose name has no culture in the
             ' parameters.
             For Each row As DataGridViewRow In DataGridViewCulturesParameters.Rows
-                If row.Cells(0).Value = True AndAlso currentAlsarenParameters.getCultureParameters(CType(row.Cells(1).Value, String)) Is Nothing Then
+                If row.Cells(0).Value = True AndAlso currentAlsarenParameters.getCultureParameters(row.Cells(1).Value) Is Nothing Then
                     DataGridViewCulturesParameters.Rows.Remove(row)
                     Exit For
                 End If

@@ -323,10 +323,8 @@ Public Class AlsarenCalcul
         Public Sub serialiser(file As String)
             Dim mySerializer As New XmlSerializer(GetType(AlsarenCalcul))
             Try
-                Dim writer As TextWriter = New StreamWriter(file)
-                Using writer
+                Using writer As TextWriter = New StreamWriter(file)
                     mySerializer.Serialize(writer, Me)
-                    writer.Close()
                 End Using
             Catch
                 Console.WriteLine("impossible de sérialiser les informations du calcul, erreur d'ecriture")
@@ -350,7 +348,6 @@ Public Class AlsarenCalcul
                 monFluxLecture = New FileStream(filename, FileMode.Open)
                 Using monFluxLecture
                     infos = mySerializer.Deserialize(monFluxLecture)
-                    monFluxLecture.Close()
                 End Using
 
                 Console.WriteLine("Objet Informations du calcul chargé: " & filename)

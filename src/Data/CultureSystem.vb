@@ -530,7 +530,6 @@ Namespace Data
         Try
             Using sourceStream As TextWriter = New StreamWriter(file)
                 serializer.Serialize(sourceStream, Me)
-                sourceStream.Close()
             End Using
         Catch
             Console.WriteLine("impossible de sérialiser le système de culture, erreur d'ecriture")
@@ -550,7 +549,6 @@ Namespace Data
             Dim obj As CultureSystem
             Using source_stream As FileStream = New FileStream(filename, FileMode.Open)
                 obj = serializer.Deserialize(source_stream)
-                source_stream.Close()
             End Using
             Console.WriteLine("Objet système de culture chargé: " & filename)
             Return obj
