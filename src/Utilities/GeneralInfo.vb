@@ -123,7 +123,6 @@ Namespace Utilities
             Try
                 osProcess = Process.GetProcessById(theProcess)
             Catch ex As ArgumentException
-                osProcess = Nothing
             End Try
 
         End Sub
