@@ -542,15 +542,15 @@ Partial Public Class frm_ParametersManagement
 
 #Region "elements commun aux onglets de gestion des travaux mécanisés"
     ''' <summary>
-    ''' Marks the new work as user-made by the current user and appends it to the list passed in.
-    ''' Callers refresh their own list view afterwards.
+    ''' Once the dialog is validated, marks the new work as user-made by the current user and
+    ''' appends it to the list passed in. Callers refresh their own list view afterwards.
     ''' </summary>
     Private Sub addWork(ByRef existingWorks As List(Of Data.WorkMaterialParameters))
         Dim work As New Data.WorkMaterialParameters
         ' The existing list is passed to the dialog along with the new work; True is the third
         ' argument of frm_workParameters.
         Dim frm_Work As New frm_workParameters(work, existingWorks, True)
-        frm_Work.ShowDialog()
+        If frm_Work.ShowDialog() <> DialogResult.OK Then Return
         work.setModificationInformations(True, Date.Now, main.users.getCurrentUser.getCompleteNameAndAdmin)
         existingWorks.Add(work)
         userModificationSinceSave = True

@@ -52,7 +52,7 @@ Public Class frm_workParameters
             currentWorkParameter.CMMO.value = NumericUpDownCMMO.Value
             currentWorkParameter.NRJcost.value = NumericUpDownNRJCost.Value
             currentWorkParameter.workingTime.value = NumericUpDownWorkingTime.Value
-            Me.Close()
+            Me.DialogResult = DialogResult.OK
         Else
             MsgBox("Le type de travail : " & TextBoxWorkName.Text & ", existe déjà. Veuillez changer le nom")
             TextBoxWorkName.Select()

@@ -157,6 +157,7 @@ Public Class ParametersTests
         dialog.TextBoxMaterialName.Text = "Semoir"
         dialog.NumericUpDownCMMO.Value = 20
         Run(dialog, "ButtonValidate_Click", Nothing, EventArgs.Empty)
+        Assert.Equal(DialogResult.OK, dialog.DialogResult)
         form.currentAlsarenParameters.worksMaterialsParameters_seedling.Add(work)
         Run(form, "RefreshSemisWorkParameters")
         Assert.Contains("Semoir test", Rows(form.ListViewSemisParameters))
