@@ -39,11 +39,12 @@ Partial Public Class frm_ParametersManagement
                 ' The path is shown before the import, so it stays in the box even when the import
                 ' fails.
                 Me.textBoxPreviousNextExcelFilePath.Text = openFileDialog.FileName
-                ' The reset comes before the import because the import receives this same object
-                ' and its returned value replaces it. If the import throws, the reset has already
-                ' run.
-                currentAlsarenParameters.InitializeAllParameters()
-                currentAlsarenParameters = DataImport.DataImportExcel.importAlsarenInitialParameters(openFileDialog.FileName, currentAlsarenParameters)
+                ' A copy is reset and filled by the import, and replaces the parameters only once
+                ' the import has succeeded. If the import throws, the parameters are left unchanged.
+                Dim importedParameters As AlsarenParameters = Utilities.CloneObject.clone(currentAlsarenParameters)
+                importedParameters.InitializeAllParameters()
+                currentAlsarenParameters = DataImport.DataImportExcel.importAlsarenInitialParameters(openFileDialog.FileName, importedParameters)
+                userModificationSinceSave = True
                 Call RefreshAllParameters()
             End If
         Catch ex As Exception
