@@ -577,8 +577,7 @@ Public Class frm_calculate
         dlgReponse = saveFileDialog.ShowDialog
 
         If dlgReponse = DialogResult.OK Then
-            currentAlsarenCalcul.serialiser(saveFileDialog.FileName)
-            MsgBox("Les informations du calcul : " & saveFileDialog.FileName & ", ont été exportées avec succès")
+            If currentAlsarenCalcul.serialiser(saveFileDialog.FileName) Then MsgBox("Les informations du calcul : " & saveFileDialog.FileName & ", ont été exportées avec succès")
         End If
     End Sub
 

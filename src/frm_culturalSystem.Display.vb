@@ -103,8 +103,7 @@ Partial Public Class frm_culturalSystem
             openDialogExportItk.Filter = "ITK(*.itk)|*.itk"
             dialogResult = openDialogExportItk.ShowDialog
             If dialogResult = Windows.Forms.DialogResult.OK Then
-                currentCultureSystem.itkList(itkIndex).serialiser(openDialogExportItk.FileName)
-                MsgBox("L'itinéraire technique : " & openDialogExportItk.FileName & ", a été exporté avec succès")
+                If currentCultureSystem.itkList(itkIndex).serialiser(openDialogExportItk.FileName) Then MsgBox("L'itinéraire technique : " & openDialogExportItk.FileName & ", a été exporté avec succès")
             End If
 
         ElseIf currentBt.Name.Contains("ButtonImportCultureItk") Then ' Import Itk

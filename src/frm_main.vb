@@ -49,8 +49,7 @@ Public Class frm_main
                         If result = Windows.Forms.DialogResult.OK Then
                             ' The file name comes from the dialog, and the .cs extension is
                             ' appended by the filter when the user omits it.
-                            currentFrmCalculate.currentAlsarenCalcul.serialiser(saveDialog.FileName)
-                            MsgBox("Les informations du calcul : " + saveDialog.FileName + ", ont été exportées avec succès")
+                            If currentFrmCalculate.currentAlsarenCalcul.serialiser(saveDialog.FileName) Then MsgBox("Les informations du calcul : " + saveDialog.FileName + ", ont été exportées avec succès")
                         End If
                     End If
                 End If
@@ -463,8 +462,7 @@ Public Class frm_main
         saveDialog.Filter = "syst de cult(*.sdc)|*.sdc"
         Dim result As Windows.Forms.DialogResult = saveDialog.ShowDialog()
         If result = Windows.Forms.DialogResult.OK Then
-            currentCultureSystem.serialiser(saveDialog.FileName)
-            MsgBox("Le système de culture : " + saveDialog.FileName + ", a été exporté avec succès")
+            If currentCultureSystem.serialiser(saveDialog.FileName) Then MsgBox("Le système de culture : " + saveDialog.FileName + ", a été exporté avec succès")
         End If
 
     End Sub

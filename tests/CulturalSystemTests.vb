@@ -103,7 +103,7 @@ Public Class CulturalSystemTests
         Describe(form, "Blé", 8)
         form.getControl("TextBox_NomItk", 0).Text = "Blé 2024"
         Dim file As String = TempFile(".itk")
-        form.currentCultureSystem.itkList(0).serialiser(file)
+        Assert.True(form.currentCultureSystem.itkList(0).serialiser(file))
         Assert.Contains("<itkName>", IO.File.ReadAllText(file))
 
         Click(form, "ButtonAddCultureItk")

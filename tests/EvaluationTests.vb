@@ -54,7 +54,7 @@ Public Class EvaluationTests
         Dim file As String = TempFile(".sdc")
         Dim saved As CultureSystem = main.getCurrentWorkSpace().getWorkSpaceCulturalSystem("SdC alt")
         saved.name = "SdC fichier"
-        saved.serialiser(file)
+        Assert.True(saved.serialiser(file))
         Dim culturalSystem As CultureSystem = CultureSystem.deSerialiser(file)
         culturalSystem.isCultureSystemRef = False
         calculate.currentAlsarenCalcul.culturesSystemsList.Add(culturalSystem)

@@ -55,7 +55,7 @@ Public Class MainWindowTests
         AddCrop("Blé")
         Dim system As CultureSystem = SaveNewSystem("SdC test", "Blé", 8)
         Dim file As String = TempFile(".sdc")
-        system.serialiser(file)
+        Assert.True(system.serialiser(file))
         Assert.Contains("<name>SdC test</name>", IO.File.ReadAllText(file))
 
         main.users.getCurrentUser().workSpaceList.Add(New UserWorkSpace("Ferme B"))

@@ -318,9 +318,9 @@ Public Class AlsarenCalcul
 
         ''' <summary>
         ''' Writes the public fields (systems, parameters, name and TabLettre) as XML. On failure it
-        ''' writes a console line and shows a message box.
+        ''' writes a console line, shows a message box and returns False.
         ''' </summary>
-        Public Sub serialiser(file As String)
+        Public Function serialiser(file As String) As Boolean
             Dim mySerializer As New XmlSerializer(GetType(AlsarenCalcul))
             Try
                 Using writer As TextWriter = New StreamWriter(file)
@@ -329,9 +329,10 @@ Public Class AlsarenCalcul
             Catch
                 Console.WriteLine("impossible de sérialiser les informations du calcul, erreur d'ecriture")
                 MsgBox("impossible de sérialiser les informations du calcul, erreur d'ecriture")
+                Return False
             End Try
-
-        End Sub
+            Return True
+        End Function
 
         ''' <summary>
         ''' Returns Nothing after showing a message box for any failure, including a missing file,

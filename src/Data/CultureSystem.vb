@@ -522,9 +522,9 @@ Namespace Data
     End Function
     ''' <summary>
     ''' Writes this object as XML to the given path, overwriting the file. Only public fields and
-    ''' properties are written.
+    ''' properties are written. On failure it shows a message box and returns False.
     ''' </summary>
-    Public Sub serialiser(file As String)
+    Public Function serialiser(file As String) As Boolean
 
         Dim serializer As XmlSerializer = New XmlSerializer(GetType(CultureSystem))
         Try
@@ -534,9 +534,10 @@ Namespace Data
         Catch
             Console.WriteLine("impossible de sérialiser le système de culture, erreur d'ecriture")
             MsgBox("impossible de sérialiser le système de culture, erreur d'ecriture")
+            Return False
         End Try
-
-    End Sub
+        Return True
+    End Function
     ''' <summary>
     ''' Loads a system saved by serialiser. On any failure it shows a message box and returns
     ''' Nothing, so callers must check for Nothing.

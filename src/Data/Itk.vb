@@ -894,22 +894,25 @@ Namespace Data
     End Function
     'serialization methode 
 
-    Public Sub serialiser(ByVal file As String)
+    Public Function serialiser(ByVal file As String) As Boolean
         ' XmlSerializer writes every public field, so itkResults, userParametersModified and
         ' observations are saved with the plan. The three lists carry XmlElement, so their items
         ' are written as repeated elements directly under the Itk element, with no wrapping list
         ' element.
         Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(Itk))
         Try
-            ' On any failure the method writes a line to the console and shows a message box.
+            ' On any failure the method writes a line to the console, shows a message box and
+            ' returns False.
             Using writer As System.IO.TextWriter = New System.IO.StreamWriter(file)
                 serializer.Serialize(writer, Me)
             End Using
         Catch
             Console.WriteLine("impossible de sérialiser L'itinéraire technique, erreur d'ecriture")
             MsgBox("impossible de sérialiser L'itinéraire technique, erreur d'ecriture")
+            Return False
         End Try
-    End Sub
+        Return True
+    End Function
 
     ''' <summary>
     ''' Returns Nothing on any failure, after showing a message box, so callers must test the
