@@ -90,9 +90,10 @@ Public Class Frm_userInformations
             currentUserInformations.getUserPersonalData.setPhoneNumberPort(TextBoxPhoneNumberPort.Text)
             currentUserInformations.setIsCurrentUser(True)
 
+            ' The password is the AdministratorPassword setting of the program's .config file.
             ' Ordinal comparison is case-sensitive. A non-matching entry never clears an
             ' administrator flag the user already has.
-            If String.Equals(TextBoxAdminstrateurPassWord.Text, "arf", StringComparison.Ordinal) Then
+            If String.Equals(TextBoxAdminstrateurPassWord.Text, My.Settings.AdministratorPassword, StringComparison.Ordinal) Then
                 currentUserInformations.isAdministrateur = True
             End If
 

@@ -16,6 +16,15 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("arf")>  _
+        Public ReadOnly Property AdministratorPassword() As String
+            Get
+                Return CType(Me("AdministratorPassword"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
