@@ -49,7 +49,8 @@ Public Class frm_main
                         If result = Windows.Forms.DialogResult.OK Then
                             ' The file name comes from the dialog, and the .cs extension is
                             ' appended by the filter when the user omits it.
-                            If currentFrmCalculate.currentAlsarenCalcul.serialiser(saveDialog.FileName) Then MsgBox("Les informations du calcul : " + saveDialog.FileName + ", ont été exportées avec succès")
+                            saveSucces = currentFrmCalculate.currentAlsarenCalcul.serialiser(saveDialog.FileName)
+                            If saveSucces Then MsgBox("Les informations du calcul : " + saveDialog.FileName + ", ont été exportées avec succès")
                         End If
                     End If
                 End If
@@ -66,8 +67,8 @@ Public Class frm_main
                     End If
                 End If
             End If
-            ' Only the cultural system branch can set this to False. Calculation and parameter
-            ' forms are always closed, even when their save dialog is cancelled.
+            ' Only the cultural system and calculation branches set this to False, when the save
+            ' asked for was not made. A cancelled save dialog still closes the calculation.
             If saveSucces = True Then ' si l'operation de sauvegarde s'est bien effectuée ou si l'utilisateur ne souhait pas sauvegarder mais ne veux pas en plus être bloqué dans son instruction de fermeture de fenetre
                 childrenFrame.Close()
             End If
