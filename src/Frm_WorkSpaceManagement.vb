@@ -63,7 +63,7 @@ Public Class Frm_WorkSpaceManagement
             currentWorkSpace.setName(TextBoxUserWorkSpaceName.Text)
             ' The form closes only when the name is free. After the duplicate message it stays
             ' open for another try.
-            Me.Close()
+            Me.DialogResult = DialogResult.OK
         End If
 
     End Sub

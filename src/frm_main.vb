@@ -388,8 +388,8 @@ Public Class frm_main
 
     End Sub
     ''' <summary>
-    ''' The workspace is added to the user's list before the naming dialog opens, and this handler
-    ''' never removes it afterwards. Nothing is serialised here.
+    ''' The workspace is added to the user's list before the naming dialog opens, and removed again
+    ''' when the dialog is closed without validating a name. Nothing is serialised here.
     ''' </summary>
     Private Sub ButtonAddWorkspace_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAddWorkspace.Click
         ' on créer le nouvel espace de travail dans le logiciel
@@ -398,7 +398,7 @@ Public Class frm_main
         main.users.getCurrentUser().workSpaceList.Add(newWorkSpace)
         ' on lui donne un nom et une description
         Dim frmWorkSpaceDesign As Frm_WorkSpaceManagement = New Frm_WorkSpaceManagement(newWorkSpace)
-        frmWorkSpaceDesign.ShowDialog()
+        If frmWorkSpaceDesign.ShowDialog() <> DialogResult.OK Then main.users.getCurrentUser().workSpaceList.Remove(newWorkSpace)
 
         ' on actualise l'affichage
         main.RefreshFrmMainUserWorkSpaceAndData(False, False, False, True, False, False)

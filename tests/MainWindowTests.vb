@@ -30,6 +30,7 @@ Public Class MainWindowTests
         Dim naming As New Frm_WorkSpaceManagement(workSpace)
         naming.TextBoxUserWorkSpaceName.Text = "Ferme A"
         Run(naming, "ButtonValidate_Click", Nothing, EventArgs.Empty)
+        Assert.Equal(DialogResult.OK, naming.DialogResult)
         main.RefreshFrmMainUserWorkSpaceAndData(False, False, False, True, False, False)
 
         Assert.Equal({"new workSpace", "Ferme A"}, window.ListBoxUserWorkspace.Items.Cast(Of String)())
